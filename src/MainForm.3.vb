@@ -1,0 +1,301 @@
+' Drives the main judging window: picking a category or author rebuilds the grid from
+' FileHandling.Entry and sets FileHandling.Numofentries, and the awards button relies on that
+' count. The awards routine pads and sorts the text totals, warns about ties among the top four,
+' writes award labels and colours into column 3, then saves the award file and shows the slideshow
+' buttons. FileHandling flags AHM, HMO and FSHM and its two percentage values decide which awards
+' are given. A category must be shown before awards are computed, so that Numofentries matches the
+' rows in the grid.
+Option Strict Off
+Option Explicit On
+
+Imports VB = Microsoft.VisualBasic
+Imports VB6 = Microsoft.VisualBasic.Compatibility
+Partial Friend Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' The picture, lastentry and typed input are reset, so nothing from the previous selection
+    ''' carries over into the new author view.
+    ''' </summary>
+    Private Sub cmbAuthors_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbAuthors.SelectedIndexChanged
+        Call ShowAllAuthors()
+        lastentry = False
+        PictureBox1.ImageLocation = ""
+        txtInputDemo.Text = ""
+        txtInputDemo.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Same reset as the author handler, but it also empties the lists on frmStanding and
+    ''' frmResults, which were built for the previous category.
+    ''' </summary>
+    Private Sub cmbCategories_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbCategories.SelectedIndexChanged
+        Call ShowAllCategories()
+        lastentry = False
+        PictureBox1.ImageLocation = ""
+        txtInputDemo.Text = ""
+        txtInputDemo.Focus()
+        frmStanding.lstImmediate.Items.Clear()
+        frmResults.lstResults.Items.Clear()
+    End Sub
+
+    Private Sub cmdAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAdd.Click
+        CleanInfo()
+        frmAdd.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Works on the grid as it is currently shown. The rows are sorted by total, then place or
+    ''' percentage labels are given to runs of rows with equal totals, so tied entries share a
+    ''' label.
+    ''' </summary>
+    Private Sub cmdAwards_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAwards.Click
+        Dim num1 As Short
+        Dim num2 As Single
+        Dim tie As Boolean
+        Dim tie1 As Boolean
+        Dim tie2 As Boolean
+        Dim threehighest As Boolean
+        Dim ans As Object
+        ' The array has indexes 0 through NumofentriesTotal. It is filled later from the sorted
+        ' grid.
+        Dim TotalArray(FileHandling.NumofentriesTotal) As Single
+
+        'If fewer than three entries within the category, leave Sub
+        If FileHandling.Numofentries < 3 Then
+            MsgBox("You don't have enough entries to use this function")
+            Exit Sub
+        End If
+        ' ans starts as No and is only replaced when a tie prompt appears. One Yes answer stops
+        ' the method before any award is written.
+        ans = vbNo
+        tie = False
+        lblAuthor2.Text = ""
+        lblPicName.Text = ""
+
+        grdTable1.FirstDisplayedScrollingRowIndex = 0
+        With grdTable1
+            'Those that are not judged still are not included and
+            'fill out with zero when column length is 1. (from 1 to 01)
+            For num1 = 0 To grdTable1.RowCount - 1
+                ' The grid sorts totals as text. Padding makes "7" become "07" and "7.5" become
+                ' "07.5", so "09" sorts below "10" instead of above it. An empty cell has length
+                ' 0, stays empty, and is not counted in num2.
+                If Len(grdTable1.Item(4, num1).Value) = 1 Or _
+                InStr(grdTable1.Item(4, num1).Value, ".") = 2 Then
+                    grdTable1.Item(4, num1).Value = "0" & grdTable1.Item(4, num1).Value
+                End If
+                'Second count the entries that have been judged at least once
+                If Len(grdTable1.Item(4, num1).Value) > 1 Then num2 = num2 + 1
+            Next num1
+            'Total sorted in descending order
+            .Sort(Total, System.ComponentModel.ListSortDirection.Descending)
+        End With
+        ' Only the first Numofentries sorted rows are copied and cleared. Column 3 loses its
+        ' category text and turns white before labels are written.
+        For num1 = 0 To FileHandling.Numofentries - 1
+            TotalArray(num1) = Val(grdTable1.Item(4, num1).Value)
+            grdTable1.Item(3, num1).Value = ""
+            grdTable1.Item(3, num1).Style.BackColor = Color.White
+            FileHandling.RowSelected = False
+        Next num1
+        ' Compares the first four totals in neighbouring pairs. For example, 24, 24, 22 gives a
+        ' tie between rows 0 and 1 and shows the prompt.
+        For num1 = 0 To 2
+            If TotalArray(num1) = TotalArray(num1 + 1) Then
+                ans = MsgBox("There is a tie. Do you want to break tie? If you answer No, you may want to give more awards for the same place.", MsgBoxStyle.YesNo, "Tie break?")
+            End If
+            If ans = vbYes Then
+                MsgBox("Click the button Find Ties and rejudge the entries with a tie.")
+                Exit Sub
+            End If
+        Next
+
+
+        With grdTable1
+            'Top three highest of those who have the same nemerical grading
+            num1 = 0
+            'Leaving this block skips the remaining awards
+            While True
+                ' Places are given only when neither AHM nor HMO is set. With HMO set and AHM
+                ' clear, only honourable mentions are given, starting at row 0.
+                If FileHandling.AHM = False Then
+                    If FileHandling.HMO = False Then
+                        ' Each place loop marks rows until the next total differs. With totals 24,
+                        ' 24, 22, 20, rows 0 and 1 get First, row 2 gets Second and row 3 gets
+                        ' Third. A zero total at row 0 means nothing was judged.
+                        Do
+                            If Val(.Item(4, num1).Value) = 0 Then
+                                MsgBox("Nothing was judged yet!")
+                                Exit While
+                            End If
+                            .Item(3, num1).Value = "First place"
+                            .Item(3, num1).Style.BackColor = Color.Lime
+                            If TotalArray(num1) <> TotalArray(num1 + 1) Then
+                                Exit Do
+                            End If
+                            num1 = num1 + 1
+                            If num1 > FileHandling.Numofentries Then
+                                Exit While
+                            End If
+                        Loop
+                        ' Moves past the last row of the first-place run. The routine stops once
+                        ' num1 passes Numofentries.
+                        num1 = num1 + 1
+                        If num1 > FileHandling.Numofentries Then
+                            Exit While
+                        End If
+
+                        Do
+                            If Val(.Item(4, num1).Value) = 0 Then
+                                Exit While
+                            End If
+                            .Item(3, num1).Value = "Second place"
+                            .Item(3, num1).Style.BackColor = Color.Aqua
+                            If TotalArray(num1) <> TotalArray(num1 + 1) Then
+                                Exit Do
+                            End If
+                            num1 = num1 + 1
+                            If num1 > FileHandling.Numofentries Then
+                                Exit While
+                            End If
+                            tie1 = True
+                        Loop
+                        num1 = num1 + 1
+                        If num1 > FileHandling.Numofentries Then
+                            Exit While
+                        End If
+
+                        ' With FSHM set, third place is skipped, and honourable mentions begin
+                        ' right after the second-place rows.
+                        If FileHandling.FSHM = False Then
+                            Do
+                                If Val(.Item(4, num1).Value) = 0 Then
+                                    Exit While
+                                End If
+                                .Item(3, num1).Value = "Third place"
+                                .Item(3, num1).Style.BackColor = Color.Magenta
+                                If TotalArray(num1) <> TotalArray(num1 + 1) Then
+                                    Exit Do
+                                End If
+                                num1 = num1 + 1
+                                If num1 > FileHandling.Numofentries Then
+                                    Exit While
+                                End If
+                                tie2 = True
+                            Loop
+                            num1 = num1 + 1
+                            If num1 > FileHandling.Numofentries Then
+                                Exit While
+                            End If
+                        End If
+                    End If
+                End If
+
+                ' The upper limit is a share of num2, the count of judged entries. For example, 20
+                ' judged at 15 % gives Int(3), so rows 1 to 3. A tie moves num1 forward inside the
+                ' Do, which lengthens the run. Exit While here also skips the honourable mentions.
+                If FileHandling.AHM = True Then
+                    For num1 = 1 To Int(num2 * FileHandling.PercentageAwards / 100)
+                        Do
+                            If num1 > num2 Then
+                                Exit While
+                            End If
+                            If Val(.Item(4, num1).Value) = 0 Then
+                                Exit While
+                            End If
+                            .Item(3, num1).Value = "Award"
+                            .Item(3, num1).Style.BackColor = Color.Lime
+                            If TotalArray(num1) = TotalArray(num1 + 1) Then
+                                num1 = num1 + 1
+                            Else
+                                Exit Do
+                            End If
+                        Loop
+                    Next
+                End If
+
+                ' Continues from whatever num1 the earlier blocks left, up to Int(num2 *
+                ' PercentageHM / 100). For example, 20 judged at 25 % goes up to row 5. Here Exit
+                ' For ends only the mentions.
+                For num1 = num1 To Int(num2 * FileHandling.PercentageHM / 100)
+                    Do
+                        If num1 > num2 Then
+                            Exit For
+                        End If
+                        If Val(.Item(4, num1).Value) = 0 Then
+                            Exit For
+                        End If
+                        .Item(3, num1).Value = "Honorable mention"
+                        .Item(3, num1).Style.BackColor = Color.Yellow
+                        If TotalArray(num1) = TotalArray(num1 + 1) Then
+                            num1 = num1 + 1
+                        Else
+                            Exit Do
+                        End If
+                    Loop
+                Next
+                Exit While
+            End While
+
+        End With
+        ' Reached after every exit from the While block, including the one after "Nothing was
+        ' judged yet!". So the award file is written from whatever labels were set.
+        FileHandling.SaveAwardFile()
+        cmdSlideShow.Visible = True
+        cmdAwardShow.Visible = True
+        System.Windows.Forms.Application.DoEvents()
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Refills the grid from FileHandling.Entry. It sets Numofentries, which cmdAwards_Click uses
+    ''' as the row count.
+    ''' </summary>
+    Private Sub ShowAllCategories()
+        Dim num1 As Short
+        Dim num2 As Short
+        grdTable1.Rows.Clear()
+        With grdTable1
+            ' Sized for every entry plus one spare row. The filtered branch shrinks it again.
+            .RowCount = FileHandling.NumofentriesTotal + 1
+            If cmbCategories.Text = "All" Then
+                FileHandling.Numofentries = FileHandling.NumofentriesTotal
+                ' With "All", every entry keeps its own index as its row.
+                For num1 = 0 To FileHandling.NumofentriesTotal - 1
+                    .Item(0, num1).Value = CStr(FileHandling.Entry(num1).EntryNumber)
+                    .Item(1, num1).Value = FileHandling.Entry(num1).EntryName
+                    .Item(2, num1).Value = FileHandling.Entry(num1).EntryAuthor
+                    .Item(3, num1).Value = FileHandling.Entry(num1).EntryCategory
+                    .Item(11, num1).Value = FileHandling.Entry(num1).EntryLink
+
+                Next
+            Else
+                ' num2 is the index of the last filled row. The value -1 means no entry matched
+                ' yet.
+                num2 = -1
+                For num1 = 0 To FileHandling.NumofentriesTotal - 1
+                    If FileHandling.Entry(num1).EntryCategory = cmbCategories.Text Then
+                        num2 = num2 + 1
+                        .Item(0, num2).Value = FileHandling.Entry(num1).EntryNumber
+                        .Item(1, num2).Value = FileHandling.Entry(num1).EntryName
+                        .Item(2, num2).Value = FileHandling.Entry(num1).EntryAuthor
+                        .Item(3, num2).Value = FileHandling.Entry(num1).EntryCategory
+                        .Item(11, num2).Value = FileHandling.Entry(num1).EntryLink
+
+                    End If
+                Next
+                ' For example, 3 matches leave num2 = 2, giving 4 rows and Numofentries 3. No
+                ' matches set num2 to 0, giving 2 empty rows and Numofentries 1.
+                If num2 = -1 Then
+                    num2 = 0
+                End If
+                .RowCount = num2 + 2
+                FileHandling.Numofentries = num2 + 1
+
+            End If
+        End With
+    End Sub
+
+End Class
