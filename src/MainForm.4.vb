@@ -139,7 +139,7 @@ Partial Friend Class MainForm
         lblAuthor2.Text = ""
 
         'delete the file (mark as ready for deletion)
-        DeletedRowNumber = Val(grdTable1.Item(0, selectedrow).Value)
+        DeletedRowNumber = Val(grdTable1.Item(0, selectedrow).Value) - 1
         ' The row keeps its place in the grid, but its number becomes 0 and its name becomes
         ' Deleted, marking it for the save.
         grdTable1.Item(0, selectedrow).Value = Val("0")

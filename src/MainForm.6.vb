@@ -320,7 +320,7 @@ loop0:
 			' reprompting.
 			On Error GoTo error1
 			num1 = grdTable1.RowCount
-			For i = 0 To num1
+			For i = 0 To num1 - 1
 				If grdTable1.Rows(i).Cells(0).Value = Val(ScanInput) Then
 					selectedrow = i
 					Call PositionCursorInTable()

@@ -147,11 +147,10 @@ Public Class frmListCreation
         On Error GoTo errorTrap
 
         ' Example - c:\test
-        FilePath = txtPath.Text & "\"
+        FilePath = txtPath.Text & "/"
         'set the destination for the file to the user query
-        dest = txtSavePath.Text & "\" & txtFileName.Text
-        ' Collapses a doubled separator, so a save path of "C:\" gives "C:\SlideShow.csv" rather
-        ' than "C:\\SlideShow.csv".
+        dest = txtSavePath.Text & "/" & txtFileName.Text
+        ' Collapses a doubled backslash typed into the path.
         dest = dest.Replace("\\", "\")
 
         ' Checked before FileOpen, so no empty list file is written.
@@ -170,7 +169,7 @@ Public Class frmListCreation
             ' Selecting item i in this single-selection list makes it the SelectedItem read on the
             ' next line.
             lstFiles.SetSelected(i, True) 'select the value
-            entry = lstFiles.SelectedItem.ToString ' get the string; e.g., "Title-by-Author.jpg"
+            entry = CType(lstFiles.SelectedItem, FileInfo).Name ' get the string; e.g., "Title-by-Author.jpg"
             ' Only the two exact cases are removed, so "Sunset-by-Ann.jpg" becomes
             ' "Sunset-by-Ann", while a ".Jpg" name keeps its extension.
             title = entry.Replace(".jpg", "")  ' remove file extension
