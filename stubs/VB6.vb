@@ -27,12 +27,7 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
 
         ''' <summary>Makes the button its form's default button, so Enter clicks it.</summary>
         Public Sub SetDefault(ByVal btn As System.Windows.Forms.Button, ByVal Value As Boolean)
-            Dim frm As System.Windows.Forms.Form = btn.FindForm()
-            If Value Then
-                frm.AcceptButton = btn
-            ElseIf frm.AcceptButton Is btn Then
-                frm.AcceptButton = Nothing
-            End If
+            If Value Then btn.FindForm().AcceptButton = btn
         End Sub
     End Module
 End Namespace
