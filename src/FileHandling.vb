@@ -143,13 +143,13 @@ Module FileHandling
         ' The loop stops at RowCount - 2, so the grid's last row is never written.
         For linecount = 0 To (MainForm.grdTable1.RowCount - 2)
             For entrycount = 0 To (MainForm.grdTable1.ColumnCount - 1)
-                ' For column 10, the value written is "No file" when column 11 is empty, otherwise
-                ' column 10's own value.
-                If entrycount = 10 Then
+                ' For column 11, the value written is "No file" when the link is empty, otherwise
+                ' the link itself.
+                If entrycount = 11 Then
                     If MainForm.grdTable1.Item(11, linecount).Value = "" Then
                         ArrData(entrycount) = "No file"
                     Else
-                        ArrData(entrycount) = MainForm.grdTable1.Item(10, linecount).Value
+                        ArrData(entrycount) = MainForm.grdTable1.Item(11, linecount).Value
                     End If
                 Else
                     ArrData(entrycount) = MainForm.grdTable1.Item(entrycount, linecount).Value

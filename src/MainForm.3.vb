@@ -193,10 +193,10 @@ Partial Friend Class MainForm
                 End If
 
                 ' The upper limit is a share of num2, the count of judged entries. For example, 20
-                ' judged at 15 % gives Int(3), so rows 1 to 3. A tie moves num1 forward inside the
+                ' judged at 15 % gives Int(3), so rows 0 to 2. A tie moves num1 forward inside the
                 ' Do, which lengthens the run. Exit While here also skips the honourable mentions.
                 If FileHandling.AHM = True Then
-                    For num1 = 1 To Int(num2 * FileHandling.PercentageAwards / 100)
+                    For num1 = 0 To Int(num2 * FileHandling.PercentageAwards / 100) - 1
                         Do
                             If num1 > num2 Then
                                 Exit While

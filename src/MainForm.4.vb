@@ -125,9 +125,9 @@ Partial Friend Class MainForm
             MsgBox("Entries can be deleted only from complete list. Select All in Categories" & " and try deletion again.")
             Exit Sub
         End If
-        ' Rejects negative rows and rows past the grid's row count before selectedrow is used as a
-        ' row index.
-        If selectedrow > grdTable1.RowCount Or selectedrow < 0 Then
+        ' Rejects negative rows, rows past the grid's last row, and rows whose number is 0 (the
+        ' spare row or one already deleted) before selectedrow is used as a row index.
+        If selectedrow >= grdTable1.RowCount Or selectedrow < 0 OrElse Val(grdTable1.Item(0, selectedrow).Value) = 0 Then
             MsgBox("Nothing was selected")
             Exit Sub
         End If
@@ -545,7 +545,7 @@ Partial Friend Class MainForm
         CommonDialog1Open.InitialDirectory = mStrAppPath
         CommonDialog1Open.Filter = "Program Files (*.csv)|*.csv|All Files (*.*)|*.*|Text Files (*.txt)|*.txt"
         CommonDialog1Open.FilterIndex = 1
-        CommonDialog1Open.ShowDialog()
+        If CommonDialog1Open.ShowDialog() = DialogResult.Cancel Then Exit Sub
         FileOpen(1, CommonDialog1Open.FileName, OpenMode.Input)
         ' The text after the last backslash is the file name, and the text up to and including it
         ' is the folder. For example, D:\Comp\entries.csv gives entries.csv and D:\Comp\.

@@ -194,6 +194,7 @@ PassAdd30:
 		txtInputDemo.Focus()
 		Exit Sub
 errHandler: 
+		FileClose(1)
 		MsgBox("Problem with input file in listing categories. Check for its location and format.")
 	End Sub
 	
@@ -486,8 +487,8 @@ errHandler:
 			
 			If grdTable1.Rows(A).Cells(4).Value = "" Then
 				
-				' Rows marked Deleted or with no entry number are passed over, not scored.
-				If grdTable1.Rows(A).Cells(0).Value.ToString = "Deleted" Or grdTable1.Rows(A).Cells(0).Value.ToString = "" Then
+				' Rows numbered 0 (deleted, or with no entry number) are passed over, not scored.
+				If grdTable1.Rows(A).Cells(0).Value.ToString = "0" Or grdTable1.Rows(A).Cells(0).Value.ToString = "" Then
 					Continue For
 				End If
 				
@@ -554,7 +555,7 @@ errHandler:
 		CommonDialog1Save.FilterIndex = 1
 		
 		
-		CommonDialog1Save.ShowDialog()
+		If CommonDialog1Save.ShowDialog() = DialogResult.Cancel Then Exit Sub
 		Dim FileName As String = CommonDialog1Save.FileName
 		
 		Dim RowCt, ColumnCt As Short
@@ -563,9 +564,6 @@ errHandler:
 		
 		' Output mode replaces any existing file of that name.
 		FileOpen(1, FileName, OpenMode.Output)
-		
-		MsgBox(grdTable1.RowCount)
-		MsgBox(grdTable1.ColumnCount)
 		
 		' Stops at RowCount - 2 because the last grid row is the spare one the loader keeps ahead
 		' of the data.
@@ -583,7 +581,6 @@ errHandler:
 					ItemCt(ColumnCt) = grdTable1.Item(ColumnCt, RowCt).Value
 				End If
 			Next ColumnCt
-			MsgBox(RowCt)
 			' The link goes out fifth, between category and total, matching the field order
 			' OpenFileAction reads.
 			WriteLine(1, ItemCt(0), ItemCt(1), ItemCt(2), ItemCt(3), ItemCt(11), ItemCt(4), ItemCt(5), ItemCt(6), ItemCt(7), ItemCt(8), ItemCt(9), ItemCt(10)) 
@@ -594,6 +591,7 @@ errHandler:
 		Exit Sub
 ' Any error while opening or writing the file lands here.
 SaveError: 
+		FileClose(1)
 		MsgBox("Problem saving the file")
 		Exit Sub
 		

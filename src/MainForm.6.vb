@@ -149,7 +149,7 @@ Partial Friend Class MainForm
 		Dim EntryText3 As String
 		' Any earlier standing line for this entry is removed by reading the three digits two
 		' characters after "#", which match the zero-padded entry number.
-		If LastEntry > 2 Then
+		If LastEntry > 0 Then
 			For j = LastEntry - 1 To 0 Step -1
 				EntryText3 = Mid(frmStanding.lstImmediate.Items(j), InStr(frmStanding.lstImmediate.Items(j), "#") + 2, 3)
 				If EntryText3 = Format(grdTable1.Item(0, selectedrow).Value, "000") Then
@@ -303,6 +303,7 @@ loop0:
 				Exit Sub
 			End If
 			Call CheckForTiesAndRejudge()
+			If ScanCancelled Then Exit Sub
 			Call CheckForPicture()
 			Call GetReadyToJudge()
 			Exit Sub
@@ -329,6 +330,7 @@ loop0:
 						Exit Sub
 					End If
 					Call CheckForTiesAndRejudge()
+					If ScanCancelled Then Exit Sub
 					Call CheckForPicture()
 					Call GetReadyToJudge()
 					Exit Sub
@@ -409,17 +411,18 @@ error1:
 ' When the file cannot be read, a built-in flat list of alternating initials and names is used
 ' instead.
 UnableToOpenClubsDatabase: 
+		FileClose(1)
 		i = 1
 		LineText = "AC,Alice Carver,AW,Arlo Warner,BA,Blake Ashford,BB,Bonnie Barlow,BR,Bert Radley,CD,Clara Dorsey,CF,Cyril Fenwick,CL,Celia Lindqvist,CW,Colin Whitby,DB,Della Bramley,DC,Dorian Cartwright,DaM,Drew Merriweather,DoM,Doreen Maddox,DP,Drew Pemberton,EH,Elmer Hollis,FA,Felix Ainsworth,GW,Greta Wexley,JO,June Oakley,JR,Joyce Rutledge,JS,Jasper Stroud,KC,Kara Conley,LC,Lena Crowley,MB,Mabel Brinkley,MC,Maud Calloway,MF,Milo Fairbanks,MG,Mason Garrick,MK,Marta Jo Kessler,ML,Morris Lytton,MV,Myles Vickery,MW,Mason Warner,NL,Nolan Lindqvist,NS,Nolan Sheridan,NV,Nora Vance,PS,PJ Sutcliffe,SB,Silas Burgess,TH,Trent Holloway,VE,Victor Ellery,BuB,Bud Bellamy,DA,Dana Alderton,DiM,Dana Mercer,SS,Sadie Stanton,WO,Wendell Orton,JM,Jonah Marlow,TJ,Tobias Jarrett,RS,Rupert Sayles,PC,Perry Colfax,AMH,add more here,,,,,,,,,,,,,,,,,,,,,"
 		LineTemp = Split(LineText, ",")
-		' Pairs are taken from positions i - 1 and i and stored at index (i + 1) / 2, so the first
-		' pair lands at index 1; the loop ends at the first empty name field.
+		' Pairs are taken from positions i - 1 and i and stored at index (i - 1) / 2, so the first
+		' pair lands at index 0, as in the file; the loop ends at the first empty name field.
 		Do Until LineTemp(i) = ""
-			Initials((i + 1) / 2) = LineTemp(i - 1)
-			FullName((i + 1) / 2) = LineTemp(i)
+			Initials((i - 1) / 2) = LineTemp(i - 1)
+			FullName((i - 1) / 2) = LineTemp(i)
 			i = i + 2
 		Loop 
-		GuessNames = (i - 2) / 2
+		GuessNames = (i - 1) / 2
 	End Sub
 	
 End Class

@@ -193,6 +193,8 @@ CleanupModelFile:
         Exit Sub
 ' Reached only through the error handler; the normal path ends at the Exit Sub above.
 WriteNewFile:
+        FileClose(1)
+        grdTable1.Rows.Clear()
         OpenDefaultItems()
 
     End Sub
@@ -335,8 +337,8 @@ WriteNewFile:
             PictureForm.txtInfo.Visible = False
             PictureForm.PictureBox1.Visible = True
             PictureForm.Show()
-            ' The caption-free show counts from grid row 1 to Numofentries - 1.
-            For ctr = 1 To Numofentries - 1
+            ' The caption-free show counts from grid row 0 to Numofentries - 1.
+            For ctr = 0 To Numofentries - 1
                 If CancelShow = True Then Exit Sub
                 picFile = grdTable1.Item(11, ctr).Value
                 PictureForm.PictureBox1.ImageLocation = picFile
@@ -403,19 +405,19 @@ WriteNewFile:
                 Select Case awardsToShow
                     Case "All"
                         ' Just fall through continue show normally
-                    Case Str(Val("1st")) Or Str(Val("1"))
+                    Case "1st", "1"
                         If grdTable1.Item(3, ctr).Value = "First place" Then ' check for first place
                             ' Fall through then wait then clean
                         Else
                             Continue For ' go on to next entry
                         End If
-                    Case Str(Val("2nd")) Or Str(Val("2"))
+                    Case "2nd", "2"
                         If grdTable1.Item(3, ctr).Value = "Second place" Then ' check for seconf place
                             ' Fall through
                         Else
                             Continue For ' go on to next entry
                         End If
-                    Case Str(Val("3rd")) Or Str(Val("3"))
+                    Case "3rd", "3"
                         If grdTable1.Item(3, ctr).Value = "Third place" Then ' check for third place
                             ' Fall through
                         Else
@@ -547,9 +549,8 @@ WriteNewFile:
         cmbCategories.Items.Add("All")
         cmbAuthors.Items.Add("All")
 
-        ' Entry gets NumofentriesTotal+2 slots; the loop fills slots 0 to NumofentriesTotal-1 from
-        ' grid rows offset by one, row j+1 into Entry(j), whereas OpenModelFile copies row j into
-        ' Entry(j).
+        ' Entry gets NumofentriesTotal+2 slots; the loop fills slots 0 to NumofentriesTotal-1,
+        ' grid row j into Entry(j), as OpenModelFile does.
         ReDim Entry(NumofentriesTotal + 1)
 
         'Lets use the IndEntry information to hold the data
@@ -559,18 +560,18 @@ WriteNewFile:
         With grdTable1
             For j = 0 To NumofentriesTotal - 1
 
-                Entry(j).EntryNumber = .Item(0, j + 1).Value
-                Entry(j).EntryName = .Item(1, j + 1).Value
-                Entry(j).EntryAuthor = .Item(2, j + 1).Value
-                Entry(j).EntryCategory = .Item(3, j + 1).Value
-                Entry(j).EntryTotal = Val(.Item(4, j + 1).Value)
-                Entry(j).EntryLink = .Item(11, j + 1).Value
+                Entry(j).EntryNumber = .Item(0, j).Value
+                Entry(j).EntryName = .Item(1, j).Value
+                Entry(j).EntryAuthor = .Item(2, j).Value
+                Entry(j).EntryCategory = .Item(3, j).Value
+                Entry(j).EntryTotal = Val(.Item(4, j).Value)
+                Entry(j).EntryLink = .Item(11, j).Value
 
             Next
         End With
 
-        ' Selection starts at grid row 1, matching that offset.
-        selectedrow = 1
+        ' Selection starts at grid row 0, the row ShowPicture reads.
+        selectedrow = 0
 
         Me.Show()
         txtInputDemo.ReadOnly = True

@@ -96,9 +96,9 @@ Partial Friend Class MainForm
     'Moves table cursor to the appropriate row, for the focus to be there.
     Public Sub PositionCursorInTable()
         ' Scrolls in pages of 20 rows. For example, row 47 gives Int(47/20) = 2, so row 40 is
-        ' shown first. At row 20 exactly, neither test matches and the scroll stays where it was.
+        ' shown first, and row 20 shows row 20 first.
         If selectedrow < 20 Then grdTable1.FirstDisplayedScrollingRowIndex = 0
-        If selectedrow > 20 Then grdTable1.FirstDisplayedScrollingRowIndex = 20 * Int(selectedrow / 20)
+        If selectedrow >= 20 Then grdTable1.FirstDisplayedScrollingRowIndex = 20 * Int(selectedrow / 20)
     End Sub
 
 
@@ -152,6 +152,7 @@ Partial Friend Class MainForm
     ''' </summary>
     Public Sub CheckForTiesAndRejudge()
         'ask about rejudging
+        ScanCancelled = False
         If frmSetup.chkOnlyShow.Checked = True Then
         Else
             ' A non-empty column 4, which holds field 5 of the entry line, means the entry was
@@ -262,6 +263,7 @@ Partial Friend Class MainForm
 
         'check for rejudge
         If frmSetup.chkOnlyShow.Checked = False Then CheckForTiesAndRejudge()
+        If ScanCancelled Then Exit Sub
 
         With grdTable1
             ' The cell is deselected so that the selection highlight does not hide the red back

@@ -1,5 +1,5 @@
 ' Lets the user walk drives and folders, then writes one comma-separated record for each file
-' listed in the current folder. Choosing a drive fills the directory list from that drive's root.
+' listed in the current folder. Choosing a drive fills both lists from that drive's root.
 ' Double-clicking a folder or ".." moves into it and refills the file list using the filter.
 ' txtPath holds the current folder, and the directory list, the file list and the output paths all
 ' build on it. The create-and-open button writes the list, passes the saved file's name and folder
@@ -89,7 +89,12 @@ Public Class frmListCreation
 
         ' get the files in the directory according to the entered 
         ' filter expression 
-        files = dir.GetFiles(txtFileFilter.Text)
+        Try
+            files = dir.GetFiles(txtFileFilter.Text)
+        Catch
+            ' An invalid filter lists no files.
+            files = New FileInfo() {}
+        End Try
 
         ' remove the existing contents of the listbox 
         lstFiles.Items.Clear()
@@ -108,13 +113,14 @@ Public Class frmListCreation
     Private Sub cmbDrives_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDrives.SelectedIndexChanged
         ' update the Directories list's root information 
         FillDirectories(True)
+        FillFiles()
     End Sub
 
     Private Sub lstDirectories_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstDirectories.DoubleClick
+        ' Before a drive is chosen there is no folder to move from.
+        If txtPath.Text = "" Then Exit Sub
         ' fill the controls to reflect the selected folder 
         FillDirectories(False)
-        ' The file list is refreshed only here, so choosing a drive alone leaves the earlier
-        ' folder's files in place.
         FillFiles()
     End Sub
 
@@ -126,7 +132,7 @@ Public Class frmListCreation
 
     End Sub
 
-    Private Sub MakeFile()
+    Private Function MakeFile() As Boolean
         Dim RandClass As New UniqueRandomString
         Dim TempRand, RandomNumber As String
         TempRand = "A"
@@ -156,7 +162,7 @@ Public Class frmListCreation
         ' Checked before FileOpen, so no empty list file is written.
         if lstFiles.Items.Count = 0 then
             MsgBox ("No files of a given type are in this directory! No file was created.")
-            exit sub
+            Exit Function
         End If
         
 
@@ -207,15 +213,16 @@ Public Class frmListCreation
         ' Close file...
         FileClose(1)
 
-
-        Exit Sub
+        MakeFile = True
+        Exit Function
 
 ' Reached by any run-time error after On Error, including a failed open or write.
 errorTrap:
+        FileClose(1)
         MsgBox("Problem with file writing. (in MakeFile)")
 
 
-    End Sub
+    End Function
 
 
     Private Sub cmdCreateAndOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCreateAndOpen.Click
@@ -224,7 +231,7 @@ errorTrap:
         ' are NOT checked and rewritten when OpenFileAction is opened.
         comingFromNewFile = True
 
-        MakeFile()
+        If Not MakeFile() Then Exit Sub
 
 
         MainForm.lblFilename.Text = Me.txtFileName.Text

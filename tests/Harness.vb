@@ -46,11 +46,11 @@ Module Harness
         Return Messages.Exists(Function(s) s.Contains(text))
     End Function
 
-    ''' <summary>Opens a competition file through menu Open; the file dialog is left by Cancel.</summary>
+    ''' <summary>Opens a competition file through menu Open and the file dialog.</summary>
     Public Sub OpenCompetition(ByVal ParamArray lines() As String)
         File.WriteAllLines(Path.Combine(Dir, "entries.csv"), lines)
         M.CommonDialog1Open.FileName = Path.Combine(Dir, "entries.csv")
-        Answers.Enqueue("Cancel")
+        Answers.Enqueue("Open")
         M.smnOpen.PerformClick()
     End Sub
 

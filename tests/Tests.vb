@@ -12,6 +12,7 @@ Module Tests
             File.Delete(app & "\" & name)
             File.Delete(Path.Combine(app, name))
         Next
+        File.WriteAllLines(app & "\ModelFile.csv", {"1,Lake,Ann Lee,Color", "2,Short"})
         For i As Integer = 1 To 4
             Using bmp As New Drawing.Bitmap(8, 8)
                 bmp.Save(Path.Combine(Dir, "p" & i & ".jpg"), Drawing.Imaging.ImageFormat.Jpeg)
@@ -55,11 +56,16 @@ Module Tests
         Run("1 start", Sub()
                            M.Show()
                            Check("1 setup message", Saw("Setup file is probably missing"))
-                           Check("1 default items", Cell(1, 0) = "Mormon Temple" And M.cmbSort.Items.Count = 5)
+                           Check("1 default items", Cell(1, 0) = "Mormon Temple" And M.cmbSort.Items.Count = 5 And M.grdTable1.RowCount = 11 And Not Saw("default file writing"))
+                           M.cmbCategories.SelectedItem = "Architecture Color"
+                           Check("1 default category", Numofentries = 3 And Cell(1, 0) = "Mormon Temple" And Cell(1, 2) = "Berlin")
+                           M.cmbCategories.SelectedItem = "All"
                            Check("1 three judges", NumofJudges = 3 And M.lblNum(2).Visible)
                        End Sub)
         ShowTime = 0
         Run("2 open", Sub()
+                          OpenCompetition("1,Short")
+                          Check("2 short record", Saw("Problem with input file in listing"))
                           OpenCompetition(Entries())
                           Check("2 grid", Cell(1, 1) = "Harbor" And Cell(11, 3) = Dir & "/p4.jpg" And Numofentries = 4)
                           Check("2 lists", M.cmbCategories.Items.Count = 3 And M.cmbAuthors.Items.Count = 3 And F.frmAdd.lstCategory.Items.Contains("Mono"))
@@ -90,6 +96,10 @@ Module Tests
                            Check("4 total", Cell(4, r) = "24" And Cell(5, r) = "7" And Cell(7, r) = "9")
                            Check("4 judged file", File.ReadAllText(Path.Combine(Dir, "entries_judged_All.csv")).Contains("""Harbor"",""Bob Ray"",""Color"",""" & Dir & "/p2.jpg"",""24"""))
                            Check("4 standings", F.frmStanding.lstImmediate.Items(0).ToString().StartsWith("76.0000, 24 points, Entry # 002"))
+                           Answers.Enqueue("Yes")
+                           Scan("2")
+                           Vote("789")
+                           Check("4 rejudged once in standings", F.frmStanding.lstImmediate.Items.Count = 1)
                        End Sub)
         Run("4 scoring rules", Sub()
                                    AbstainBy0Vote = True
@@ -125,6 +135,10 @@ Module Tests
                                      Check("5 rejudge asked", Saw("Rejudge this picture?") And selectedrow = 1 And Not M.txtInputDemo.ReadOnly)
                                      Vote("555")
                                      Check("5 rejudged", Cell(4, 1) = "15")
+                                     Totals("23", "15", "7.12", "12")
+                                     Answers.Enqueue("No")
+                                     Raise(M.grdTable1, "OnClick", EventArgs.Empty)
+                                     Check("5 No keeps the score", Saw("All already judged") And M.txtInputDemo.ReadOnly)
                                      M.grdTable1.CurrentCell = M.grdTable1.Item(1, 3)
                                      Raise(M.grdTable1, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(1, 3))
                                      Check("5 edit form", F.frmNewValue.Visible And F.frmNewValue.txtNewValue.Text = "Street")
@@ -163,7 +177,7 @@ Module Tests
                                  PercentageAwards = 50
                                  PercentageHM = 75
                                  M.cmdAwards.PerformClick()
-                                 Check("7 AHM percentages", Cell(3, 1) = "Award" And Cell(3, 2) = "Award" And Cell(3, 3) = "Honorable mention")
+                                 Check("7 AHM percentages", Cell(3, 0) = "Award" And Cell(3, 1) = "Award" And Cell(3, 2) = "Honorable mention")
                              End Sub)
         Run("8 sort", Sub()
                           M.cmbSort.Text = "Pic_Name"
@@ -215,6 +229,9 @@ Module Tests
                           F.frmAdd.cmdAdd.PerformClick()
                           Check("10 row", Cell(0, 4) = "5" And Cell(1, 4) = "Dunes" And Entry(4).EntryAuthor = "Cy Ode")
                           Check("10 file", File.ReadAllText(Path.Combine(Dir, "entries_ItemsAdded.csv")).Contains("5,""Dunes"",""Cy Ode"",""Color"",""No file"""))
+                          Scan("5")
+                          Vote("5555")
+                          Check("10 judged without a link", File.ReadAllText(Path.Combine(Dir, "entries_judged_All.csv")).Contains("5,""Dunes"",""Cy Ode"",""Color"",""No file"",""20"""))
                       End Sub)
         Run("11 delete", Sub()
                              selectedrow = 2
@@ -227,13 +244,19 @@ Module Tests
                              Check("11 file", File.ReadAllText(Path.Combine(Dir, "entries_ItemsDeleted.csv")).Contains("0,""Deleted"""))
                              M.cmdDelete.PerformClick()
                              Check("11 needs a selection", Saw("Nothing was selected"))
+                             Messages.Clear()
+                             selectedrow = M.grdTable1.RowCount - 1
+                             RowSelected = True
+                             M.cmdDelete.PerformClick()
+                             Check("11 spare row refused", Saw("Nothing was selected") And Not Saw("will be deleted") And Entry(0).EntryName = "Sunrise")
                          End Sub)
         Run("12 save", Sub()
                            M.CommonDialog1Save.FileName = Path.Combine(Dir, "saved.csv")
-                           Answers.Enqueue("Cancel")
+                           Answers.Enqueue("Save")
                            M.smnSave.PerformClick()
                            Dim lines = File.ReadAllLines(Path.Combine(Dir, "saved.csv"))
-                           Check("12 saved", lines.Length = 5 And lines(4).Contains("""Dunes"",""Cy Ode"",""Color"",""No file"","""","""",") And Not lines(3).Contains("#") And lines(0).Contains("""Sunrise"",""Ann Lee"",""Color"",""" & Dir & "/p1.jpg"",""23"",""7"""))
+                           Check("12 one dialog", Messages.Count = 1)
+                           Check("12 saved", lines.Length = 5 And lines(4).Contains("""Dunes"",""Cy Ode"",""Color"",""No file"",""20"",""5"",") And Not lines(3).Contains("#") And lines(0).Contains("""Sunrise"",""Ann Lee"",""Color"",""" & Dir & "/p1.jpg"",""23"",""7"""))
                        End Sub)
         AddHandler F.PictureForm.txtInfo.TextChanged, Sub()
                                                           If F.PictureForm.txtInfo.Text = "" And LastInfo <> "" Then Shown.Add(LastInfo)
@@ -243,6 +266,14 @@ Module Tests
                                            Answers.Enqueue("Yes")
                                            M.cmdSlideShow.PerformClick()
                                            Check("14 slide show", Shown.Count = 5 And Shown.Contains("Ann Lee, Sunrise") And Saw("That's all folks!") And Not F.PictureForm.Visible)
+                                           Dim seen As New List(Of String)
+                                           Dim watch As New Timer With {.Interval = 10}
+                                           AddHandler watch.Tick, Sub() seen.Add(F.PictureForm.PictureBox1.ImageLocation)
+                                           watch.Start()
+                                           Answers.Enqueue("No")
+                                           M.cmdSlideShow.PerformClick()
+                                           watch.Stop()
+                                           Check("14 caption-free show from the first row", seen.Contains(Cell(11, 0)) And seen.Contains(Cell(11, 3)))
                                            Totals("24", "20", "15", "12", "10")
                                            AHM = False
                                            M.cmdAwards.PerformClick()
@@ -250,6 +281,10 @@ Module Tests
                                            InputAnswers.Enqueue("1")
                                            M.cmdAwardShow.PerformClick()
                                            Check("14 award show", Shown.Count = 1 AndAlso Shown(0).StartsWith("First place, Ann Lee"))
+                                           Shown.Clear()
+                                           InputAnswers.Enqueue("Award")
+                                           M.cmdAwardShow.PerformClick()
+                                           Check("14 award show by name", Shown.Count = 3)
                                            CancelShow = False
                                            F.PictureForm.Show()
                                            Raise(F.PictureForm, "OnKeyDown", New KeyEventArgs(Keys.Escape))
@@ -271,6 +306,16 @@ Module Tests
                                       Check("15 file", lines.Length = 4 And keys = 4 And lines.Any(Function(x) x.Contains(",""p4"",""Author not specified"",") And x.EndsWith("""" & Dir & "/p4.jpg""")))
                                       l.cmdCreateAndOpen.PerformClick()
                                       Check("15 opened", Numofentries = 4 And File.Exists(Cell(11, 3)) And M.lblFilename.Text = "show.csv")
+                                      M.MakeFileForSlideshowToolStripMenuItem.PerformClick()
+                                      l = F.frmListCreation
+                                      Raise(l.lstDirectories, "OnDoubleClick", EventArgs.Empty)
+                                      l.txtPath.Text = Dir
+                                      Raise(l.lstDirectories, "OnDoubleClick", EventArgs.Empty)
+                                      l.cmbDrives.SelectedItem = "/"
+                                      Check("15 drive lists its own files", l.txtPath.Text = "/" And l.lstFiles.Items.Count = 0)
+                                      l.txtFileName.Text = "none.csv"
+                                      l.cmdCreateAndOpen.PerformClick()
+                                      Check("15 empty list not opened", Saw("No files of a given type") And l.Visible And M.lblFilename.Text = "show.csv")
                                   End Sub)
         Run("16 help about register", Sub()
                                           M.smnHelp.PerformClick()
@@ -296,5 +341,10 @@ Module Tests
                                                  F.frmListCreation.cmdExit.PerformClick()
                                                  Check("17 exit", Not F.frmListCreation.Visible)
                                              End Sub)
+        Run("11 reopened list passes over the deleted entry", Sub()
+                                                                  Dim deleted = File.ReadAllLines(Path.Combine(Dir, "entries_ItemsDeleted.csv")).First(Function(x) x.StartsWith("0,"))
+                                                                  OpenCompetition({deleted}.Concat(Entries()).ToArray())
+                                                                  Check("11 deleted not judged", selectedrow = 1 And M.lblPicName.Text = "Sunrise")
+                                                              End Sub)
     End Sub
 End Module
