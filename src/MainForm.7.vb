@@ -405,19 +405,19 @@ WriteNewFile:
                 Select Case awardsToShow
                     Case "All"
                         ' Just fall through continue show normally
-                    Case "1st", "1"
+                    Case Str(Val("1st")) Or Str(Val("1"))
                         If grdTable1.Item(3, ctr).Value = "First place" Then ' check for first place
                             ' Fall through then wait then clean
                         Else
                             Continue For ' go on to next entry
                         End If
-                    Case "2nd", "2"
+                    Case Str(Val("2nd")) Or Str(Val("2"))
                         If grdTable1.Item(3, ctr).Value = "Second place" Then ' check for seconf place
                             ' Fall through
                         Else
                             Continue For ' go on to next entry
                         End If
-                    Case "3rd", "3"
+                    Case Str(Val("3rd")) Or Str(Val("3"))
                         If grdTable1.Item(3, ctr).Value = "Third place" Then ' check for third place
                             ' Fall through
                         Else
