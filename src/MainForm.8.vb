@@ -261,8 +261,8 @@ Partial Friend Class MainForm
         CheckForValidEntry()
         If EntryNotValid Then Exit Sub
 
-        'check for rejudge
-        If frmSetup.chkOnlyShow.Checked = False Then CheckForTiesAndRejudge()
+        'check for rejudge (it asks nothing in show-only mode, but clears ScanCancelled there too)
+        CheckForTiesAndRejudge()
         If ScanCancelled Then Exit Sub
 
         With grdTable1
