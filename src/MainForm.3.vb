@@ -50,12 +50,8 @@ Partial Friend Class MainForm
     ''' label.
     ''' </summary>
     Private Sub cmdAwards_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAwards.Click
-        Dim num1 As Short
-        Dim num2 As Single
-        Dim tie As Boolean
-        Dim tie1 As Boolean
-        Dim tie2 As Boolean
-        Dim threehighest As Boolean
+        Dim row As Short
+        Dim judgedCount As Single
         Dim ans As Object
         ' The array has indexes 0 through NumofentriesTotal. It is filled later from the sorted
         ' grid.
@@ -69,7 +65,6 @@ Partial Friend Class MainForm
         ' ans starts as No and is only replaced when a tie prompt appears. One Yes answer stops
         ' the method before any award is written.
         ans = vbNo
-        tie = False
         lblAuthor2.Text = ""
         lblPicName.Text = ""
 
@@ -77,32 +72,32 @@ Partial Friend Class MainForm
         With grdTable1
             'Those that are not judged still are not included and
             'fill out with zero when column length is 1. (from 1 to 01)
-            For num1 = 0 To grdTable1.RowCount - 1
+            For row = 0 To grdTable1.RowCount - 1
                 ' The grid sorts totals as text. Padding makes "7" become "07" and "7.5" become
                 ' "07.5", so "09" sorts below "10" instead of above it. An empty cell has length
-                ' 0, stays empty, and is not counted in num2.
-                If Len(grdTable1.Item(4, num1).Value) = 1 Or _
-                InStr(grdTable1.Item(4, num1).Value, ".") = 2 Then
-                    grdTable1.Item(4, num1).Value = "0" & grdTable1.Item(4, num1).Value
+                ' 0, stays empty, and is not counted in judgedCount.
+                If Len(grdTable1.Item(4, row).Value) = 1 Or _
+                InStr(grdTable1.Item(4, row).Value, ".") = 2 Then
+                    grdTable1.Item(4, row).Value = "0" & grdTable1.Item(4, row).Value
                 End If
                 'Second count the entries that have been judged at least once
-                If Len(grdTable1.Item(4, num1).Value) > 1 Then num2 = num2 + 1
-            Next num1
+                If Len(grdTable1.Item(4, row).Value) > 1 Then judgedCount = judgedCount + 1
+            Next row
             'Total sorted in descending order
             .Sort(Total, System.ComponentModel.ListSortDirection.Descending)
         End With
         ' Only the first Numofentries sorted rows are copied and cleared. Column 3 loses its
         ' category text and turns white before labels are written.
-        For num1 = 0 To FileHandling.Numofentries - 1
-            TotalArray(num1) = Val(grdTable1.Item(4, num1).Value)
-            grdTable1.Item(3, num1).Value = ""
-            grdTable1.Item(3, num1).Style.BackColor = Color.White
+        For row = 0 To FileHandling.Numofentries - 1
+            TotalArray(row) = Val(grdTable1.Item(4, row).Value)
+            grdTable1.Item(3, row).Value = ""
+            grdTable1.Item(3, row).Style.BackColor = Color.White
             FileHandling.RowSelected = False
-        Next num1
+        Next row
         ' Compares the first four totals in neighbouring pairs. For example, 24, 24, 22 gives a
         ' tie between rows 0 and 1 and shows the prompt.
-        For num1 = 0 To 2
-            If TotalArray(num1) = TotalArray(num1 + 1) Then
+        For row = 0 To 2
+            If TotalArray(row) = TotalArray(row + 1) Then
                 ans = MsgBox("There is a tie. Do you want to break tie? If you answer No, you may want to give more awards for the same place.", MsgBoxStyle.YesNo, "Tie break?")
             End If
             If ans = vbYes Then
@@ -114,7 +109,7 @@ Partial Friend Class MainForm
 
         With grdTable1
             'Top three highest of those who have the same nemerical grading
-            num1 = 0
+            row = 0
             'Leaving this block skips the remaining awards
             While True
                 ' Places are given only when neither AHM nor HMO is set. With HMO set and AHM
@@ -125,44 +120,43 @@ Partial Friend Class MainForm
                         ' 24, 22, 20, rows 0 and 1 get First, row 2 gets Second and row 3 gets
                         ' Third. A zero total at row 0 means nothing was judged.
                         Do
-                            If Val(.Item(4, num1).Value) = 0 Then
+                            If Val(.Item(4, row).Value) = 0 Then
                                 MsgBox("Nothing was judged yet!")
                                 Exit While
                             End If
-                            .Item(3, num1).Value = "First place"
-                            .Item(3, num1).Style.BackColor = Color.Lime
-                            If TotalArray(num1) <> TotalArray(num1 + 1) Then
+                            .Item(3, row).Value = "First place"
+                            .Item(3, row).Style.BackColor = Color.Lime
+                            If TotalArray(row) <> TotalArray(row + 1) Then
                                 Exit Do
                             End If
-                            num1 = num1 + 1
-                            If num1 > FileHandling.Numofentries Then
+                            row = row + 1
+                            If row > FileHandling.Numofentries Then
                                 Exit While
                             End If
                         Loop
                         ' Moves past the last row of the first-place run. The routine stops once
-                        ' num1 passes Numofentries.
-                        num1 = num1 + 1
-                        If num1 > FileHandling.Numofentries Then
+                        ' row passes Numofentries.
+                        row = row + 1
+                        If row > FileHandling.Numofentries Then
                             Exit While
                         End If
 
                         Do
-                            If Val(.Item(4, num1).Value) = 0 Then
+                            If Val(.Item(4, row).Value) = 0 Then
                                 Exit While
                             End If
-                            .Item(3, num1).Value = "Second place"
-                            .Item(3, num1).Style.BackColor = Color.Aqua
-                            If TotalArray(num1) <> TotalArray(num1 + 1) Then
+                            .Item(3, row).Value = "Second place"
+                            .Item(3, row).Style.BackColor = Color.Aqua
+                            If TotalArray(row) <> TotalArray(row + 1) Then
                                 Exit Do
                             End If
-                            num1 = num1 + 1
-                            If num1 > FileHandling.Numofentries Then
+                            row = row + 1
+                            If row > FileHandling.Numofentries Then
                                 Exit While
                             End If
-                            tie1 = True
                         Loop
-                        num1 = num1 + 1
-                        If num1 > FileHandling.Numofentries Then
+                        row = row + 1
+                        If row > FileHandling.Numofentries Then
                             Exit While
                         End If
 
@@ -170,44 +164,44 @@ Partial Friend Class MainForm
                         ' right after the second-place rows.
                         If FileHandling.FSHM = False Then
                             Do
-                                If Val(.Item(4, num1).Value) = 0 Then
+                                If Val(.Item(4, row).Value) = 0 Then
                                     Exit While
                                 End If
-                                .Item(3, num1).Value = "Third place"
-                                .Item(3, num1).Style.BackColor = Color.Magenta
-                                If TotalArray(num1) <> TotalArray(num1 + 1) Then
+                                .Item(3, row).Value = "Third place"
+                                .Item(3, row).Style.BackColor = Color.Magenta
+                                If TotalArray(row) <> TotalArray(row + 1) Then
                                     Exit Do
                                 End If
-                                num1 = num1 + 1
-                                If num1 > FileHandling.Numofentries Then
+                                row = row + 1
+                                If row > FileHandling.Numofentries Then
                                     Exit While
                                 End If
-                                tie2 = True
                             Loop
-                            num1 = num1 + 1
-                            If num1 > FileHandling.Numofentries Then
+                            row = row + 1
+                            If row > FileHandling.Numofentries Then
                                 Exit While
                             End If
                         End If
                     End If
                 End If
 
-                ' The upper limit is a share of num2, the count of judged entries. For example, 20
-                ' judged at 15 % gives Int(3), so rows 0 to 2. A tie moves num1 forward inside the
-                ' Do, which lengthens the run. Exit While here also skips the honourable mentions.
+                ' The upper limit is a share of judgedCount, the count of judged entries. For
+                ' example, 20 judged at 15 % gives Int(3), so rows 0 to 2. A tie moves row forward
+                ' inside the Do, which lengthens the run. Exit While here also skips the honourable
+                ' mentions.
                 If FileHandling.AHM = True Then
-                    For num1 = 0 To Int(num2 * FileHandling.PercentageAwards / 100) - 1
+                    For row = 0 To Int(judgedCount * FileHandling.PercentageAwards / 100) - 1
                         Do
-                            If num1 > num2 Then
+                            If row > judgedCount Then
                                 Exit While
                             End If
-                            If Val(.Item(4, num1).Value) = 0 Then
+                            If Val(.Item(4, row).Value) = 0 Then
                                 Exit While
                             End If
-                            .Item(3, num1).Value = "Award"
-                            .Item(3, num1).Style.BackColor = Color.Lime
-                            If TotalArray(num1) = TotalArray(num1 + 1) Then
-                                num1 = num1 + 1
+                            .Item(3, row).Value = "Award"
+                            .Item(3, row).Style.BackColor = Color.Lime
+                            If TotalArray(row) = TotalArray(row + 1) Then
+                                row = row + 1
                             Else
                                 Exit Do
                             End If
@@ -215,21 +209,21 @@ Partial Friend Class MainForm
                     Next
                 End If
 
-                ' Continues from whatever num1 the earlier blocks left, up to Int(num2 *
+                ' Continues from whatever row the earlier blocks left, up to Int(judgedCount *
                 ' PercentageHM / 100). For example, 20 judged at 25 % goes up to row 5. Here Exit
                 ' For ends only the mentions.
-                For num1 = num1 To Int(num2 * FileHandling.PercentageHM / 100)
+                For row = row To Int(judgedCount * FileHandling.PercentageHM / 100)
                     Do
-                        If num1 > num2 Then
+                        If row > judgedCount Then
                             Exit For
                         End If
-                        If Val(.Item(4, num1).Value) = 0 Then
+                        If Val(.Item(4, row).Value) = 0 Then
                             Exit For
                         End If
-                        .Item(3, num1).Value = "Honorable mention"
-                        .Item(3, num1).Style.BackColor = Color.Yellow
-                        If TotalArray(num1) = TotalArray(num1 + 1) Then
-                            num1 = num1 + 1
+                        .Item(3, row).Value = "Honorable mention"
+                        .Item(3, row).Style.BackColor = Color.Yellow
+                        If TotalArray(row) = TotalArray(row + 1) Then
+                            row = row + 1
                         Else
                             Exit Do
                         End If
@@ -254,8 +248,8 @@ Partial Friend Class MainForm
     ''' as the row count.
     ''' </summary>
     Private Sub ShowAllCategories()
-        Dim num1 As Short
-        Dim num2 As Short
+        Dim i As Short
+        Dim lastRow As Short
         grdTable1.Rows.Clear()
         With grdTable1
             ' Sized for every entry plus one spare row. The filtered branch shrinks it again.
@@ -263,36 +257,36 @@ Partial Friend Class MainForm
             If cmbCategories.Text = "All" Then
                 FileHandling.Numofentries = FileHandling.NumofentriesTotal
                 ' With "All", every entry keeps its own index as its row.
-                For num1 = 0 To FileHandling.NumofentriesTotal - 1
-                    .Item(0, num1).Value = CStr(FileHandling.Entry(num1).EntryNumber)
-                    .Item(1, num1).Value = FileHandling.Entry(num1).EntryName
-                    .Item(2, num1).Value = FileHandling.Entry(num1).EntryAuthor
-                    .Item(3, num1).Value = FileHandling.Entry(num1).EntryCategory
-                    .Item(11, num1).Value = FileHandling.Entry(num1).EntryLink
+                For i = 0 To FileHandling.NumofentriesTotal - 1
+                    .Item(0, i).Value = CStr(FileHandling.Entry(i).EntryNumber)
+                    .Item(1, i).Value = FileHandling.Entry(i).EntryName
+                    .Item(2, i).Value = FileHandling.Entry(i).EntryAuthor
+                    .Item(3, i).Value = FileHandling.Entry(i).EntryCategory
+                    .Item(11, i).Value = FileHandling.Entry(i).EntryLink
 
                 Next
             Else
-                ' num2 is the index of the last filled row. The value -1 means no entry matched
+                ' lastRow is the index of the last filled row. The value -1 means no entry matched
                 ' yet.
-                num2 = -1
-                For num1 = 0 To FileHandling.NumofentriesTotal - 1
-                    If FileHandling.Entry(num1).EntryCategory = cmbCategories.Text Then
-                        num2 = num2 + 1
-                        .Item(0, num2).Value = FileHandling.Entry(num1).EntryNumber
-                        .Item(1, num2).Value = FileHandling.Entry(num1).EntryName
-                        .Item(2, num2).Value = FileHandling.Entry(num1).EntryAuthor
-                        .Item(3, num2).Value = FileHandling.Entry(num1).EntryCategory
-                        .Item(11, num2).Value = FileHandling.Entry(num1).EntryLink
+                lastRow = -1
+                For i = 0 To FileHandling.NumofentriesTotal - 1
+                    If FileHandling.Entry(i).EntryCategory = cmbCategories.Text Then
+                        lastRow = lastRow + 1
+                        .Item(0, lastRow).Value = FileHandling.Entry(i).EntryNumber
+                        .Item(1, lastRow).Value = FileHandling.Entry(i).EntryName
+                        .Item(2, lastRow).Value = FileHandling.Entry(i).EntryAuthor
+                        .Item(3, lastRow).Value = FileHandling.Entry(i).EntryCategory
+                        .Item(11, lastRow).Value = FileHandling.Entry(i).EntryLink
 
                     End If
                 Next
-                ' For example, 3 matches leave num2 = 2, giving 4 rows and Numofentries 3. No
-                ' matches set num2 to 0, giving 2 empty rows and Numofentries 1.
-                If num2 = -1 Then
-                    num2 = 0
+                ' For example, 3 matches leave lastRow = 2, giving 4 rows and Numofentries 3. No
+                ' matches set lastRow to 0, giving 2 empty rows and Numofentries 1.
+                If lastRow = -1 Then
+                    lastRow = 0
                 End If
-                .RowCount = num2 + 2
-                FileHandling.Numofentries = num2 + 1
+                .RowCount = lastRow + 2
+                FileHandling.Numofentries = lastRow + 1
 
             End If
         End With

@@ -22,7 +22,7 @@ Partial Friend Class MainForm
     ''' </summary>
     Private Sub ShowAllAuthors()
         grdTable1.Rows.Clear()
-        Dim i, j As Short
+        Dim i, lastRow As Short
 
         With grdTable1
             ' Makes room for every entry plus one spare row before filling, so the filtered branch
@@ -60,48 +60,48 @@ Partial Friend Class MainForm
                     .Item(11, i).Value = Entry(i).EntryLink
                 Next i
             Else
-                ' j is the last row written; matching entries are packed from row 0 regardless of
-                ' where they sit in Entry.
-                j = -1
+                ' lastRow is the last row written; matching entries are packed from row 0 regardless
+                ' of where they sit in Entry.
+                lastRow = -1
                 For i = 0 To NumofentriesTotal - 1
                     If Entry(i).EntryAuthor = cmbAuthors.Text Then
-                        j = j + 1
+                        lastRow = lastRow + 1
                         ' Unlike the All branch, the entry number is stored as its raw value
                         ' rather than through CStr.
-                        .Item(0, j).Value = Entry(i).EntryNumber
-                        .Item(1, j).Value = Entry(i).EntryName
-                        .Item(2, j).Value = Entry(i).EntryAuthor
-                        .Item(3, j).Value = Entry(i).EntryCategory
+                        .Item(0, lastRow).Value = Entry(i).EntryNumber
+                        .Item(1, lastRow).Value = Entry(i).EntryName
+                        .Item(2, lastRow).Value = Entry(i).EntryAuthor
+                        .Item(3, lastRow).Value = Entry(i).EntryCategory
                         If Entry(i).EntryTotal <> 0 Then
-                            .Item(4, j).Value = CStr(Entry(i).EntryTotal)
+                            .Item(4, lastRow).Value = CStr(Entry(i).EntryTotal)
                         End If
                         If Entry(i).EntryJ1 <> 0 Then
-                            .Item(5, j).Value = CStr(Entry(i).EntryJ1)
+                            .Item(5, lastRow).Value = CStr(Entry(i).EntryJ1)
                         End If
                         If Entry(i).EntryJ2 <> 0 Then
-                            .Item(6, j).Value = CStr(Entry(i).EntryJ2)
+                            .Item(6, lastRow).Value = CStr(Entry(i).EntryJ2)
                         End If
                         If Entry(i).EntryJ3 <> 0 Then
-                            .Item(7, j).Value = CStr(Entry(i).EntryJ3)
+                            .Item(7, lastRow).Value = CStr(Entry(i).EntryJ3)
                         End If
                         If Entry(i).EntryJ4 <> 0 Then
-                            .Item(8, j).Value = CStr(Entry(i).EntryJ4)
+                            .Item(8, lastRow).Value = CStr(Entry(i).EntryJ4)
                         End If
                         If Entry(i).EntryJ5 <> 0 Then
-                            .Item(9, j).Value = CStr(Entry(i).EntryJ5)
+                            .Item(9, lastRow).Value = CStr(Entry(i).EntryJ5)
                         End If
                         If Entry(i).EntryJ6 <> 0 Then
-                            .Item(10, j).Value = CStr(Entry(i).EntryJ6)
+                            .Item(10, lastRow).Value = CStr(Entry(i).EntryJ6)
                         End If
-                        .Item(11, j).Value = Entry(i).EntryLink
+                        .Item(11, lastRow).Value = Entry(i).EntryLink
                     End If
                 Next i
-                ' The grid is shrunk to the matches plus one spare row. For example, 3 matches
-                ' leave j = 2, RowCount 4 and Numofentries 3. With no match, j is forced to 0,
+                ' The grid is shrunk to the matches plus one spare row. For example, 3 matches leave
+                ' lastRow = 2, RowCount 4 and Numofentries 3. With no match, lastRow is forced to 0,
                 ' giving RowCount 2 and Numofentries 1.
-                If j = -1 Then j = 0
-                .RowCount = j + 2
-                Numofentries = j + 1
+                If lastRow = -1 Then lastRow = 0
+                .RowCount = lastRow + 2
+                Numofentries = lastRow + 1
             End If
         End With
     End Sub
@@ -111,7 +111,7 @@ Partial Friend Class MainForm
     ''' </summary>
     Private Sub cmdDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDelete.Click
 
-        Dim DeletedRowNumber As Object = ""
+        Dim DeletedEntryIndex As Object = ""
         Call CleanInfo()
 
         ' RowSelected must have been set by a row selection; it is cleared again below, so each
@@ -139,23 +139,23 @@ Partial Friend Class MainForm
         lblAuthor2.Text = ""
 
         'delete the file (mark as ready for deletion)
-        DeletedRowNumber = Val(grdTable1.Item(0, selectedrow).Value) - 1
+        DeletedEntryIndex = Val(grdTable1.Item(0, selectedrow).Value) - 1
         ' The row keeps its place in the grid, but its number becomes 0 and its name becomes
         ' Deleted, marking it for the save.
         grdTable1.Item(0, selectedrow).Value = Val("0")
         grdTable1.Item(1, selectedrow).Style.BackColor = System.Drawing.Color.White
         grdTable1.Item(1, selectedrow).Value = "Deleted"
-        Entry(DeletedRowNumber).EntryName = "Deleted"
-        Entry(DeletedRowNumber).EntryAuthor = ""
-        Entry(DeletedRowNumber).EntryCategory = ""
-        Entry(DeletedRowNumber).EntryTotal = 0
-        Entry(DeletedRowNumber).EntryJ1 = 0
-        Entry(DeletedRowNumber).EntryJ2 = 0
-        Entry(DeletedRowNumber).EntryJ3 = 0
-        Entry(DeletedRowNumber).EntryJ4 = 0
-        Entry(DeletedRowNumber).EntryJ5 = 0
-        Entry(DeletedRowNumber).EntryJ6 = 0
-        Entry(DeletedRowNumber).EntryLink = ""
+        Entry(DeletedEntryIndex).EntryName = "Deleted"
+        Entry(DeletedEntryIndex).EntryAuthor = ""
+        Entry(DeletedEntryIndex).EntryCategory = ""
+        Entry(DeletedEntryIndex).EntryTotal = 0
+        Entry(DeletedEntryIndex).EntryJ1 = 0
+        Entry(DeletedEntryIndex).EntryJ2 = 0
+        Entry(DeletedEntryIndex).EntryJ3 = 0
+        Entry(DeletedEntryIndex).EntryJ4 = 0
+        Entry(DeletedEntryIndex).EntryJ5 = 0
+        Entry(DeletedEntryIndex).EntryJ6 = 0
+        Entry(DeletedEntryIndex).EntryLink = ""
 
         Dim j As Short
         With grdTable1
@@ -181,7 +181,7 @@ Partial Friend Class MainForm
         End If
         Call CleanInfo()
         Dim i As Short
-        Dim y8, y9, y10 As Single
+        Dim rowTotal, totalAbove, totalBelow As Single
 
         With grdTable1
             ' Scrolls back to the first row so the sorted top results are in view.
@@ -209,23 +209,23 @@ Partial Friend Class MainForm
             For i = 0 To Numofentries - 1
                 selectedrow = i
                 ' Val reads padded text back as a number, so "07" gives 7.
-                y8 = Val(.Item(4, selectedrow).Value)
+                rowTotal = Val(.Item(4, selectedrow).Value)
                 If selectedrow > 0 Then
-                    y9 = Val(.Item(4, selectedrow - 1).Value)
+                    totalAbove = Val(.Item(4, selectedrow - 1).Value)
                 Else
-                    y9 = 0
+                    totalAbove = 0
                 End If
                 ' This test always passes inside the loop, so the last entry is compared with the
                 ' spare row that ShowAllAuthors leaves after the entries; a blank cell reads as 0.
                 If selectedrow < Numofentries Then
-                    y10 = Val(.Item(4, selectedrow + 1).Value)
+                    totalBelow = Val(.Item(4, selectedrow + 1).Value)
                 Else
-                    y10 = 0
+                    totalBelow = 0
                 End If
-                ' The y8 > 0 test keeps unscored entries from tying with one another. For totals
-                ' 25, 25, 22, rows 0 and 1 are marked and row 2 is not. The loop also leaves
+                ' The rowTotal > 0 test keeps unscored entries from tying with one another. For
+                ' totals 25, 25, 22, rows 0 and 1 are marked and row 2 is not. The loop also leaves
                 ' selectedrow on the last entry.
-                If (y8 > 0) And ((y8 = y9) Or (y8 = y10)) Then
+                If (rowTotal > 0) And ((rowTotal = totalAbove) Or (rowTotal = totalBelow)) Then
                     .Item(3, selectedrow).Value = "A Tie"
                 End If
             Next i
@@ -452,17 +452,17 @@ Partial Friend Class MainForm
         cmbSort.Items.Add("Category")
 
 
-        Dim i, NumW As Short
+        Dim i, labelWidth As Short
         For i = 0 To 5
             lblNum(i).Top = grdTable1.Top
         Next i
-        ' Label width is the grid's left offset split into judge count plus one parts. For
-        ' example, with the grid at X = 400 and 3 judges, NumW = 100, and labels 0 to 2 start at
-        ' 40, 145 and 250.
-        NumW = Int((grdTable1.Location.X / (NumofJudges + 1)))
+        ' Label width is the grid's left offset split into judge count plus one parts. For example,
+        ' with the grid at X = 400 and 3 judges, labelWidth = 100, and labels 0 to 2 start at 40,
+        ' 145 and 250.
+        labelWidth = Int((grdTable1.Location.X / (NumofJudges + 1)))
         For i = 0 To NumofJudges - 1
-            lblNum(i).Left = Int(0.4 * NumW + i * 1.05 * NumW)
-            lblNum(i).Width = NumW
+            lblNum(i).Left = Int(0.4 * labelWidth + i * 1.05 * labelWidth)
+            lblNum(i).Width = labelWidth
             ' Only the first NumofJudges labels are shown; the rest stay at the grid's top but
             ' keep their visibility.
             lblNum(i).Visible = True
