@@ -42,16 +42,15 @@ Partial Friend Class MainForm
 		' stops the load partway.
 		On Error GoTo errHandler
 		
-		Dim I, J, countrecords As Short
-		Dim RecordBuff(30) As String
+		Dim lineNumber As Short
 		Dim inrecord As String
-		Dim arrays As Object
+		Dim fields As Object
 		Dim A As Short
 		
 		Dim AllCatExists As Boolean = False
 		Dim AllAutExists As Boolean = False
 		
-		I = 1 : J = 0
+		lineNumber = 1
 		cmbCategories.Items.Clear()
 		cmbAuthors.Items.Clear()
 		cmbCategories.Text = "All"
@@ -95,37 +94,37 @@ Partial Friend Class MainForm
 			' Quotes are stripped because saving writes strings with WriteLine, which wraps them
 			' in quotes.
 			inrecord = Replace(inrecord, """", "")
-			arrays = Split(inrecord, ",")
+			fields = Split(inrecord, ",")
 			
 			With grdTable1
-				' Keeps the grid one row ahead of the record being written, so row I - 1 always
+				' Keeps the grid one row ahead of the record being written, so row lineNumber - 1 always
 				' exists; saving skips that last row again.
-				If I + 1 > .RowCount Then
+				If lineNumber + 1 > .RowCount Then
 					.Rows.Add()
 				End If
 				
 				' The file holds the picture link as its fifth field, but the grid shows the total
 				' in column 4 and moves the link to column 11; saving puts the link back in fifth
 				' place.
-				.Rows(I - 1).Cells(0).Value = Val(arrays(0)) 'entrynumber
-				.Rows(I - 1).Cells(1).Value = arrays(1) 'entryname
-				.Rows(I - 1).Cells(2).Value = arrays(2) 'author
-				.Rows(I - 1).Cells(3).Value = arrays(3) 'category
-				.Rows(I - 1).Cells(4).Value = arrays(5) 'entrytotal 'empty point, created when file is doted into the program
-				.Rows(I - 1).Cells(5).Value = arrays(6) 'JudgesPoints
-				.Rows(I - 1).Cells(6).Value = arrays(7) 'Judges Points
-				.Rows(I - 1).Cells(7).Value = arrays(8) 'Judges Points
-				.Rows(I - 1).Cells(8).Value = arrays(9) 'Judges Points
-				.Rows(I - 1).Cells(9).Value = arrays(10) 'Judges Points
-				.Rows(I - 1).Cells(10).Value = arrays(11) 'Judges Points
-				.Rows(I - 1).Cells(11).Value = arrays(4) 'pic's link
+				.Rows(lineNumber - 1).Cells(0).Value = Val(fields(0)) 'entrynumber
+				.Rows(lineNumber - 1).Cells(1).Value = fields(1) 'entryname
+				.Rows(lineNumber - 1).Cells(2).Value = fields(2) 'author
+				.Rows(lineNumber - 1).Cells(3).Value = fields(3) 'category
+				.Rows(lineNumber - 1).Cells(4).Value = fields(5) 'entrytotal 'empty point, created when file is doted into the program
+				.Rows(lineNumber - 1).Cells(5).Value = fields(6) 'JudgesPoints
+				.Rows(lineNumber - 1).Cells(6).Value = fields(7) 'Judges Points
+				.Rows(lineNumber - 1).Cells(7).Value = fields(8) 'Judges Points
+				.Rows(lineNumber - 1).Cells(8).Value = fields(9) 'Judges Points
+				.Rows(lineNumber - 1).Cells(9).Value = fields(10) 'Judges Points
+				.Rows(lineNumber - 1).Cells(10).Value = fields(11) 'Judges Points
+				.Rows(lineNumber - 1).Cells(11).Value = fields(4) 'pic's link
 			End With
-			I = I + 1
+			lineNumber = lineNumber + 1
 		Loop 
 		
 		FileClose(1)
 		
-		Numofentries = I - 1
+		Numofentries = lineNumber - 1
 		NumofentriesTotal = Numofentries
 		' ReDim gives indices 0 to NumofentriesTotal, one more than the loop below fills.
 		ReDim Entry(NumofentriesTotal)
@@ -142,39 +141,37 @@ Partial Friend Class MainForm
 			Entry(A).EntryLink = grdTable1.Rows(A).Cells(11).Value
 		Next A
 		
-		Dim AutListed(0) As String
-		Dim I1, J1, IDispSum As Integer
+		Dim listCount, listIndex As Integer
 		
 		'Add authors from the BD to the combo list: frmMain/cmbAuthors
-		ReDim AutListed(NumofentriesTotal)
-		' I1 tracks the list size as names are added, so an author repeated later in the file
+		' listCount tracks the list size as names are added, so an author repeated later in the file
 		' matches the copy just added: with Ann, Bob, Ann the list ends as All, Ann, Bob.
-		I1 = cmbAuthors.Items.Count
+		listCount = cmbAuthors.Items.Count
 		For A = 0 To NumofentriesTotal - 1
 			
-			For J1 = 0 To I1 - 1
-				If Entry(A).EntryAuthor = cmbAuthors.Items.Item(J1).ToString Then
-					GoTo PassAdd20
+			For listIndex = 0 To listCount - 1
+				If Entry(A).EntryAuthor = cmbAuthors.Items.Item(listIndex).ToString Then
+					GoTo NextAuthor
 				End If
-			Next J1
+			Next listIndex
 			cmbAuthors.Items.Add(Entry(A).EntryAuthor)
-			I1 = I1 + 1
-PassAdd20: 
+			listCount = listCount + 1
+NextAuthor: 
 		Next A
 		
 		'Add categories from the BD to the combo list: frmMain/cmbCategories
-		I1 = cmbCategories.Items.Count
+		listCount = cmbCategories.Items.Count
 		' Same duplicate check as for authors, comparing each category against every item already
 		' listed, "All" included.
 		For A = 0 To NumofentriesTotal - 1
-			For J1 = 0 To I1 - 1
-				If Entry(A).EntryCategory = cmbCategories.Items.Item(J1).ToString Then
-					GoTo PassAdd30
+			For listIndex = 0 To listCount - 1
+				If Entry(A).EntryCategory = cmbCategories.Items.Item(listIndex).ToString Then
+					GoTo NextCategory
 				End If
-			Next J1
+			Next listIndex
 			cmbCategories.Items.Add(Entry(A).EntryCategory)
-			I1 = I1 + 1
-PassAdd30: 
+			listCount = listCount + 1
+NextCategory: 
 		Next A
 		
 		'Add categories from the BD to the combo list on frmAdd
@@ -208,8 +205,6 @@ errHandler:
 		
 		
 		' This code handles the type-in of the score
-		
-		Dim k As Object
 		
 		' A black first indicator box means input is blocked, so anything typed is thrown away on
 		' both forms.
@@ -477,7 +472,6 @@ errHandler:
 		
 		
 		Dim A As Short
-		Dim Ans As Object
 		
 		For A = 0 To Numofentries - 1
 			
@@ -535,7 +529,7 @@ errHandler:
 		
 		txtInputDemo.ReadOnly = True
 		
-		Ans = MsgBox("All already judged", , "Already judged")
+		MsgBox("All already judged", , "Already judged")
 		Exit Sub
 		
 	End Sub
@@ -558,8 +552,8 @@ errHandler:
 		If CommonDialog1Save.ShowDialog() = DialogResult.Cancel Then Exit Sub
 		Dim FileName As String = CommonDialog1Save.FileName
 		
-		Dim RowCt, ColumnCt As Short
-		Dim ItemCt(11) As Object
+		Dim row, column As Short
+		Dim values(11) As Object
 		
 		
 		' Output mode replaces any existing file of that name.
@@ -567,24 +561,24 @@ errHandler:
 		
 		' Stops at RowCount - 2 because the last grid row is the spare one the loader keeps ahead
 		' of the data.
-		For RowCt = 0 To grdTable1.RowCount - 2
-			For ColumnCt = 0 To grdTable1.ColumnCount - 1
+		For row = 0 To grdTable1.RowCount - 2
+			For column = 0 To grdTable1.ColumnCount - 1
 				' An empty link is saved as "No file", which start treats like an empty link after
 				' the next load.
-				If ColumnCt = 11 Then
-					If grdTable1.Item(11, RowCt).Value = "" Then
-						ItemCt(11) = "No file"
+				If column = 11 Then
+					If grdTable1.Item(11, row).Value = "" Then
+						values(11) = "No file"
 					Else
-						ItemCt(11) = grdTable1.Item(11, RowCt).Value ' file's link
+						values(11) = grdTable1.Item(11, row).Value ' file's link
 					End If
 				Else
-					ItemCt(ColumnCt) = grdTable1.Item(ColumnCt, RowCt).Value
+					values(column) = grdTable1.Item(column, row).Value
 				End If
-			Next ColumnCt
+			Next column
 			' The link goes out fifth, between category and total, matching the field order
 			' OpenFileAction reads.
-			WriteLine(1, ItemCt(0), ItemCt(1), ItemCt(2), ItemCt(3), ItemCt(11), ItemCt(4), ItemCt(5), ItemCt(6), ItemCt(7), ItemCt(8), ItemCt(9), ItemCt(10)) 
-		Next RowCt
+			WriteLine(1, values(0), values(1), values(2), values(3), values(11), values(4), values(5), values(6), values(7), values(8), values(9), values(10)) 
+		Next row
 		
 		FileClose(1)
 		

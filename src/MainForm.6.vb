@@ -53,26 +53,26 @@ Partial Friend Class MainForm
 			If Len(CStr(TempTotal)) = 7 Then lblSum.Text = Format(TempTotal + (Val(lblSum.Text) / 10000), "00.0000")
 		Else
 			TempTotal = 0
-			Dim num As Short
-			num = 0
+			Dim nonzeroCount As Short
+			nonzeroCount = 0
 			For i = 0 To NumofJudges - 1
 				TempTotal = TempTotal + Val(lblNum(i).Text)
 				If Val(lblNum(i).Text) > 0 Then
-					num = num + 1
+					nonzeroCount = nonzeroCount + 1
 				End If
 			Next 
 			If AbstainBy0Vote Then
 				Dim fillby0value As Short
-				If (num < NumofJudges And num > 0) Then
+				If (nonzeroCount < NumofJudges And nonzeroCount > 0) Then
 					' Abstentions (zeros) are filled with the average of the nonzero scores
 					' rounded up: scores 7, 8, 0 give Int(7.5 - 0.01) + 1 = 8 and a total of 23,
 					' while an exact average of 7 stays 7.
-					fillby0value = Int(TempTotal / num - 0.01) + 1
-					TempTotal = TempTotal + ((NumofJudges - num) * fillby0value)
+					fillby0value = Int(TempTotal / nonzeroCount - 0.01) + 1
+					TempTotal = TempTotal + ((NumofJudges - nonzeroCount) * fillby0value)
 				Else
-					' Reached when no judge gave a nonzero score; if every judge scored, num
+					' Reached when no judge gave a nonzero score; if every judge scored, nonzeroCount
 					' equals NumofJudges and nothing needs filling.
-					If num < NumofJudges Then
+					If nonzeroCount < NumofJudges Then
 						PictureForm.Hide()
 						MsgBox("All entries were 0")
 						CleanJudgesInput()
@@ -144,15 +144,15 @@ Partial Friend Class MainForm
 
 		'Redo of the listbox in the Forms.Results:
 		'Before redoing the list box, it's necessary to remove entries that have changed!!!
-		Dim LastEntry As Short
-		LastEntry = frmStanding.lstImmediate.Items.Count
-		Dim EntryText3 As String
+		Dim lineCount As Short
+		lineCount = frmStanding.lstImmediate.Items.Count
+		Dim entryNumberText As String
 		' Any earlier standing line for this entry is removed by reading the three digits two
 		' characters after "#", which match the zero-padded entry number.
-		If LastEntry > 0 Then
-			For j = LastEntry - 1 To 0 Step -1
-				EntryText3 = Mid(frmStanding.lstImmediate.Items(j), InStr(frmStanding.lstImmediate.Items(j), "#") + 2, 3)
-				If EntryText3 = Format(grdTable1.Item(0, selectedrow).Value, "000") Then
+		If lineCount > 0 Then
+			For j = lineCount - 1 To 0 Step -1
+				entryNumberText = Mid(frmStanding.lstImmediate.Items(j), InStr(frmStanding.lstImmediate.Items(j), "#") + 2, 3)
+				If entryNumberText = Format(grdTable1.Item(0, selectedrow).Value, "000") Then
 					frmStanding.lstImmediate.Items.RemoveAt(j)
 				End If
 			Next
@@ -162,9 +162,9 @@ Partial Friend Class MainForm
 		' totals first: a total of 23 gives "77.0000, 23 points, Entry # 005, ...".
 		frmStanding.lstImmediate.Items.Add(Format(100 - Entry(selectedrow).EntryTotal, "00.0000") + ", " + CStr(Entry(selectedrow).EntryTotal) + " points, Entry # " + Format(grdTable1.Item(0, selectedrow).Value, "000") + ", " & grdTable1.Item(2, selectedrow).Value & ", " & grdTable1.Item(1, selectedrow).Value)
 		frmResults.lstResults.Items.Clear()
-		LastEntry = frmStanding.lstImmediate.Items.Count
-		If LastEntry > 10 Then LastEntry = 10
-		For j = 0 To LastEntry - 1
+		lineCount = frmStanding.lstImmediate.Items.Count
+		If lineCount > 10 Then lineCount = 10
+		For j = 0 To lineCount - 1
 			' Starting at character 10 drops the nine-character key and its comma and space, so
 			' the results list shows only points and entry details.
 			frmResults.lstResults.Items.Add(Mid(frmStanding.lstImmediate.Items(j), 10))
@@ -273,7 +273,7 @@ Partial Friend Class MainForm
 			End If
 		End If
 
-loop0:
+AskAgain:
 		VB6.SetDefault(frmScan.cmdOK, True)
 		' frmScan is modal and leaves its result in ScanInput: "Cancel", "Rejudge", "DoNext" or an
 		' entry number.
@@ -308,20 +308,20 @@ loop0:
 			Call GetReadyToJudge()
 			Exit Sub
 		End If
-		Dim temp1 As Single
-		Dim num1, i As Short
-		temp1 = Val(ScanInput)
+		Dim scannedNumber As Single
+		Dim rowCount, i As Short
+		scannedNumber = Val(ScanInput)
 		Call RemoveRedCol1()
 		' Val yields 0 for non-numeric text, so text and a scanned 0 are both rejected here.
-		If temp1 = 0 Then
+		If scannedNumber = 0 Then
 			MsgBox("The first column must be a number...")
 			Exit Sub
 		Else
 			' Any runtime error during the row search jumps to error1 and ends the scan without
 			' reprompting.
 			On Error GoTo error1
-			num1 = grdTable1.RowCount
-			For i = 0 To num1 - 1
+			rowCount = grdTable1.RowCount
+			For i = 0 To rowCount - 1
 				If grdTable1.Rows(i).Cells(0).Value = Val(ScanInput) Then
 					selectedrow = i
 					Call PositionCursorInTable()
@@ -342,7 +342,7 @@ loop0:
 			txtInputDemo.ReadOnly = True
 			response = MsgBox("Scanned entry is not included in the input file. Upload appropriate file, or select different entry.", 0, "Unknown entry")
 			' An unknown number shows the dialog again instead of returning.
-			GoTo loop0
+			GoTo AskAgain
  
 error1:
 			MsgBox("Scanned input was out if range. Check for the validity of the entry!")
@@ -358,7 +358,7 @@ error1:
 		If NumofJudges > 6 Then
 			Exit Sub
 		End If
-		Dim j As Short
+		Dim labelWidth As Short
 		Dim i As Short
 		For i = 0 To 5
 			lblNum(i).Visible = False
@@ -366,10 +366,10 @@ error1:
 		Next 
 		' With the grid at X = 700 and six judges, each label is 100 wide and labels start at 40,
 		' 145, 250 and so on, leaving a 5-pixel gap.
-		j = Int(grdTable1.Location.X / (NumofJudges + 1))
+		labelWidth = Int(grdTable1.Location.X / (NumofJudges + 1))
 		For i = 0 To NumofJudges - 1
-			lblNum(i).Left = Int(0.4 * j + i * 1.05 * j)
-			lblNum(i).Width = j
+			lblNum(i).Left = Int(0.4 * labelWidth + i * 1.05 * labelWidth)
+			lblNum(i).Width = labelWidth
 			lblNum(i).Visible = True
 		Next 
 	End Sub
@@ -388,7 +388,7 @@ error1:
 	Public Sub OpenClubsDatabase()
 		Dim LineText As String
 		Dim i As Short
-		Dim LineTemp As Object
+		Dim fields As Object
 		mStrAppPath = Application.StartupPath
 
 		'full path to the database.
@@ -399,9 +399,9 @@ error1:
 		Dim count As Short = 0
 		Do While Not EOF(1) ' Loop until end of line.
 			LineText = LineInput(1)
-			LineTemp = Split(LineText, ",")
-			Initials(count) = LineTemp(0)
-			FullName(count) = LineTemp(1)
+			fields = Split(LineText, ",")
+			Initials(count) = fields(0)
+			FullName(count) = fields(1)
 			count = count + 1
 		Loop
 		FileClose(1)
@@ -414,12 +414,12 @@ UnableToOpenClubsDatabase:
 		FileClose(1)
 		i = 1
 		LineText = "AC,Alice Carver,AW,Arlo Warner,BA,Blake Ashford,BB,Bonnie Barlow,BR,Bert Radley,CD,Clara Dorsey,CF,Cyril Fenwick,CL,Celia Lindqvist,CW,Colin Whitby,DB,Della Bramley,DC,Dorian Cartwright,DaM,Drew Merriweather,DoM,Doreen Maddox,DP,Drew Pemberton,EH,Elmer Hollis,FA,Felix Ainsworth,GW,Greta Wexley,JO,June Oakley,JR,Joyce Rutledge,JS,Jasper Stroud,KC,Kara Conley,LC,Lena Crowley,MB,Mabel Brinkley,MC,Maud Calloway,MF,Milo Fairbanks,MG,Mason Garrick,MK,Marta Jo Kessler,ML,Morris Lytton,MV,Myles Vickery,MW,Mason Warner,NL,Nolan Lindqvist,NS,Nolan Sheridan,NV,Nora Vance,PS,PJ Sutcliffe,SB,Silas Burgess,TH,Trent Holloway,VE,Victor Ellery,BuB,Bud Bellamy,DA,Dana Alderton,DiM,Dana Mercer,SS,Sadie Stanton,WO,Wendell Orton,JM,Jonah Marlow,TJ,Tobias Jarrett,RS,Rupert Sayles,PC,Perry Colfax,AMH,add more here,,,,,,,,,,,,,,,,,,,,,"
-		LineTemp = Split(LineText, ",")
+		fields = Split(LineText, ",")
 		' Pairs are taken from positions i - 1 and i and stored at index (i - 1) / 2, so the first
 		' pair lands at index 0, as in the file; the loop ends at the first empty name field.
-		Do Until LineTemp(i) = ""
-			Initials((i - 1) / 2) = LineTemp(i - 1)
-			FullName((i - 1) / 2) = LineTemp(i)
+		Do Until fields(i) = ""
+			Initials((i - 1) / 2) = fields(i - 1)
+			FullName((i - 1) / 2) = fields(i)
 			i = i + 2
 		Loop 
 		GuessNames = (i - 1) / 2
