@@ -11,9 +11,6 @@ Imports Judging.FileHandling
 
 Partial Friend Class MainForm
     Inherits System.Windows.Forms.Form
-#Region "Variables"
-
-#End Region
 
     Sub OpenModelFile()
 
@@ -41,17 +38,15 @@ Partial Friend Class MainForm
 
         lblDirectory.Text = mStrAppPath
 
-        Dim strTemp() As String
         Dim stringinput As String
-        Dim item As Object
+        Dim fields As Object
         Dim row As Integer
-        Dim ctr2, ctr3 As Short
         Dim CategoryFound As Boolean = False
         Dim AuthorFound As Boolean = False
         Dim j As Short
         Dim i As Short
 
-        Dim ii As Short = 0
+        Dim lineCount As Short = 0
 
         cmbCategories.Items.Clear() 'Just to be extra careful, clear the combo boxes
         cmbAuthors.Items.Clear()
@@ -88,8 +83,8 @@ Partial Friend Class MainForm
         Do
             stringinput = LineInput(1)	'Read a line from the file
             ' The eight extra commas add eight fields, so a line of four fields (number, name,
-            ' author, category) still splits into twelve and item(11) exists; a line of three or
-            ' fewer fields makes item(11) fail, and the error handler loads the sample list
+            ' author, category) still splits into twelve and fields(11) exists; a line of three or
+            ' fewer fields makes fields(11) fail, and the error handler loads the sample list
             ' instead.
             stringinput = stringinput & ",,,,,,,,"	 'Pad with number of commas equal to number of columns to avoid index errors from missing data
 
@@ -99,10 +94,10 @@ Partial Friend Class MainForm
             stringinput = Replace(stringinput, Chr(34), "", 1, -1, CompareMethod.Binary)
 
             'This next little bit is a neat little function. First, it spilts the line up into the component strings based upon their position
-            'in the stringinput string. (For example, if stringinput were a1,b2,c3, this line would assign a1 to item(0),b2 to item(1) and c3 to item(2)
-            item = Split(stringinput, ",")
+            'in the stringinput string. (For example, if stringinput were a1,b2,c3, this line would assign a1 to fields(0),b2 to fields(1) and c3 to fields(2)
+            fields = Split(stringinput, ",")
 
-            'This next bit just formats the data and assigns the proper item (EntryNumber, EntryName, EntryAuthor and EntryCategory) to each
+            'This next bit just formats the data and assigns the proper fields (EntryNumber, EntryName, EntryAuthor and EntryCategory) to each
             'cell in the appropriate column
 
             With grdTable1
@@ -113,51 +108,51 @@ Partial Friend Class MainForm
                 row = .Rows.Add()
                 ' Val turns the entry number into a number and yields 0 for text that does not
                 ' start with digits.
-                .Item(0, row).Value = Val(item(0))
-                .Item(1, row).Value = item(1)
-                .Item(2, row).Value = item(2)
-                .Item(3, row).Value = item(3)
-                .Item(4, row).Value = item(5)   'Put in item4 for now
-                .Item(5, row).Value = item(6)   'Put in item5 for now
-                .Item(6, row).Value = item(7)   'Put in item6 for now
-                .Item(7, row).Value = item(8)   'Put in item7 for now
-                .Item(8, row).Value = item(9)   'Put in item8 for now
-                .Item(9, row).Value = item(10)   'Put in item9 for now
-                .Item(10, row).Value = item(11)   'Put in item10 for now
-                .Item(11, row).Value = item(4)   'Put in item11 for now
+                .Item(0, row).Value = Val(fields(0))
+                .Item(1, row).Value = fields(1)
+                .Item(2, row).Value = fields(2)
+                .Item(3, row).Value = fields(3)
+                .Item(4, row).Value = fields(5)
+                .Item(5, row).Value = fields(6)
+                .Item(6, row).Value = fields(7)
+                .Item(7, row).Value = fields(8)
+                .Item(8, row).Value = fields(9)
+                .Item(9, row).Value = fields(10)
+                .Item(10, row).Value = fields(11)
+                .Item(11, row).Value = fields(4)
             End With
             'Now that the category has been read in, loop through all the combo box entries, and see if
-            'The indeicies match. If they don't id the value (the category - sosme entry item(3)) in the combo box.
-            For ctr2 = 0 To cmbCategories.Items.Count
-                If VB6.GetItemString(cmbCategories, ctr2) = item(3) Then ' Category list	
+            'The indeicies match. If they don't id the value (the category - sosme entry fields(3)) in the combo box.
+            For i = 0 To cmbCategories.Items.Count
+                If VB6.GetItemString(cmbCategories, i) = fields(3) Then ' Category list	
                     CategoryFound = True
                 End If
-            Next ctr2
+            Next i
             ' Each category is added only once; the flag is reset after every row so the next row
             ' is checked afresh.
-            If CategoryFound = False Then cmbCategories.Items.Add(item(3)) ' If not found, add it to the combo box
+            If CategoryFound = False Then cmbCategories.Items.Add(fields(3)) ' If not found, add it to the combo box
             CategoryFound = False
 
             'Now that the Author has been read in, loop through all the combo box entries, and see if
-            'The indeicies match. If they don't id the value (the Author - sosme entry item(2)) in the combo box.
+            'The indeicies match. If they don't id the value (the Author - sosme entry fields(2)) in the combo box.
 
-            For ctr3 = 0 To cmbAuthors.Items.Count
+            For i = 0 To cmbAuthors.Items.Count
                 ' Same check for authors, keeping one combo entry per distinct author.
-                If VB6.GetItemString(cmbAuthors, ctr3) = item(2) Then ' Author list	
+                If VB6.GetItemString(cmbAuthors, i) = fields(2) Then ' Author list	
                     AuthorFound = True
                 End If
-            Next ctr3
-            If AuthorFound = False Then cmbAuthors.Items.Add(item(2)) 'If not found, add it to the combo box
+            Next i
+            If AuthorFound = False Then cmbAuthors.Items.Add(fields(2)) 'If not found, add it to the combo box
             AuthorFound = False
-            ' ii counts lines read and becomes both entry counts below.
-            ii = ii + 1
+            ' lineCount counts lines read and becomes both entry counts below.
+            lineCount = lineCount + 1
         Loop Until EOF(1)	'Keep looping until we reach the end of the file
 
 CleanupModelFile:
-        NumofentriesTotal = ii
+        NumofentriesTotal = lineCount
         FileClose(1)
-        ' A bound of ii gives ii+1 slots (0 to ii), matching the inclusive loop below, which
-        ' copies grid rows 0 to ii.
+        ' A bound of lineCount gives lineCount+1 slots (0 to lineCount), matching the inclusive loop
+        ' below, which copies grid rows 0 to lineCount.
         ReDim Entry(NumofentriesTotal)
 
         'Lets use the IndEntry information to hold the data
@@ -182,8 +177,8 @@ CleanupModelFile:
             If VB6.GetItemString(cmbCategories, j) <> "All" Then frmAdd.lstCategory.Items.Add(VB6.GetItemString(cmbCategories, j)) ' Go through all items and add to category list on add form
         Next
 
-        Numofentries = ii 'Returns total number of entries		
-        NumofentriesTotal = ii 'Returns total number of entries		
+        Numofentries = lineCount 'Returns total number of entries		
+        NumofentriesTotal = lineCount 'Returns total number of entries		
 
         ' Selection starts at grid row 0, the row ShowPicture reads.
         selectedrow = 0
@@ -297,9 +292,8 @@ WriteNewFile:
 
         Dim ctr As Short
         Dim response As Object
-        Dim categoryLine As String
-        Dim filename As String
-        Dim CharWidth As Short
+        Dim entryAuthor As String
+        Dim entryName As String
 
         ' Yes captions each picture with its author and name; No shows the pictures alone.
         response = MsgBox("Should I show the author and picture name?", MsgBoxStyle.YesNo)
@@ -314,13 +308,12 @@ WriteNewFile:
                 If CancelShow = True Then Exit Sub
                 ' The name in column 1 loses ".jpg", and column 2 supplies the author, so the
                 ' caption reads "author, name".
-                filename = grdTable1.Item(1, ctr).Value.ToString.Replace(".jpg", "")
-                categoryLine = grdTable1.Item(2, ctr).Value
-                PictureForm.txtInfo.Text = categoryLine & ", " & filename
+                entryName = grdTable1.Item(1, ctr).Value.ToString.Replace(".jpg", "")
+                entryAuthor = grdTable1.Item(2, ctr).Value
+                PictureForm.txtInfo.Text = entryAuthor & ", " & entryName
                 ' Caption width is estimated at 8 pixels a character plus 10; "Ann Lee, Beach" (14
                 ' characters) gives 14*8+10 = 122 pixels.
-                CharWidth = Len(PictureForm.txtInfo.Text) * 8 + 10
-                PictureForm.txtInfo.Width = CharWidth
+                PictureForm.txtInfo.Width = Len(PictureForm.txtInfo.Text) * 8 + 10
                 picFile = grdTable1.Item(11, ctr).Value
                 PictureForm.PictureBox1.ImageLocation = picFile
                 PictureForm.txtInfo.BringToFront()
@@ -378,9 +371,8 @@ WriteNewFile:
         ' before any picture is shown.
         If awardsToShow = "" Then Exit Sub
         Dim ctr As Short
-        Dim category As String
-        Dim filename As String
-        Dim CharWidth As Short
+        Dim entryAuthor As String
+        Dim entryName As String
         Dim Awardctr As Single
 
         ' Awardctr counts only the pictures actually shown.
@@ -392,11 +384,11 @@ WriteNewFile:
         PictureForm.Show()
         For ctr = 0 To Numofentries - 1
             If CancelShow = True Then Exit Sub ' Stop the show if esc has been hit
-            filename = grdTable1.Item(1, ctr).Value.ToString.Replace(".jpg", "") ' Use to getr the .jpg string then replace with nothing, second parameter above
-            category = grdTable1.Item(2, ctr).Value
+            entryName = grdTable1.Item(1, ctr).Value.ToString.Replace(".jpg", "") ' Use to getr the .jpg string then replace with nothing, second parameter above
+            entryAuthor = grdTable1.Item(2, ctr).Value
             ' The caption joins column 3, the author and the name; it is set before the filter, so
             ' a skipped row's text is simply overwritten by the next row.
-            PictureForm.txtInfo.Text = grdTable1.Item(3, ctr).Value & ", " & category & ", " & filename
+            PictureForm.txtInfo.Text = grdTable1.Item(3, ctr).Value & ", " & entryAuthor & ", " & entryName
 
             ' Rows with an empty column 3 are skipped under every choice, including "All".
             If grdTable1.Item(3, ctr).Value <> "" Then ' if not blank
@@ -449,8 +441,7 @@ WriteNewFile:
                 picFile = grdTable1.Item(11, ctr).Value
                 PictureForm.PictureBox1.ImageLocation = picFile
 
-                CharWidth = Len(PictureForm.txtInfo.Text) * 8 + 10
-                PictureForm.txtInfo.Width = CharWidth
+                PictureForm.txtInfo.Width = Len(PictureForm.txtInfo.Text) * 8 + 10
                 PictureForm.txtInfo.BringToFront()
                 Awardctr = Awardctr + 1
                 System.Windows.Forms.Application.DoEvents()
@@ -492,9 +483,6 @@ WriteNewFile:
         cmdScan.Visible = True
 
         Dim stringinput As String
-        Dim ctr2 As Short
-        Dim CategoryFound As Boolean = False
-        Dim AuthorFound As Boolean = False
 
         cmbCategories.Items.Clear() 'Just to be extra careful, clear the combo boxes
         cmbAuthors.Items.Clear()
@@ -582,9 +570,9 @@ WriteNewFile:
         ' From here any error goes to DefaultWriteProblem, which only reports it, so the slide
         ' show buttons are not made visible.
         mStrAppPath = My.Application.Info.DirectoryPath & "\"
-        ' item holds one row with indices 0 to 11, so the inner loop needs a grid of at most
+        ' values holds one row with indices 0 to 11, so the inner loop needs a grid of at most
         ' twelve columns.
-        Dim item(11)
+        Dim values(11)
 
 
         lblDirectory.Text = mStrAppPath
@@ -595,26 +583,26 @@ WriteNewFile:
 
         FileOpen(1, mStrAppPath & "Model-Shrt.csv", OpenMode.Output)
 
-        Dim row1, col As Short
+        Dim row, col As Short
 
         ' Writes rows 0 to RowCount - 2, which is every row except the last.
-        For row1 = 0 To grdTable1.RowCount - 2
+        For row = 0 To grdTable1.RowCount - 2
             For col = 0 To grdTable1.ColumnCount - 1
                 If col = 11 Then
                     ' An empty link is written as the text "No file".
-                    If grdTable1.Item(11, row1).Value.ToString = "" Then
-                        item(col) = "No file"
+                    If grdTable1.Item(11, row).Value.ToString = "" Then
+                        values(col) = "No file"
                     Else
-                        item(col) = grdTable1.Item(11, row1).Value
+                        values(col) = grdTable1.Item(11, row).Value
                     End If
                 Else
-                    item(col) = grdTable1.Item(col, row1).Value
+                    values(col) = grdTable1.Item(col, row).Value
                 End If
             Next col
             ' WriteLine separates values with commas and quotes strings, and it writes the link
             ' fifth, matching the field order OpenModelFile maps into column 11.
-            WriteLine(1, item(0), item(1), item(2), item(3), item(11), item(4), item(5), item(6), item(7), item(8), item(9), item(10))
-        Next row1
+            WriteLine(1, values(0), values(1), values(2), values(3), values(11), values(4), values(5), values(6), values(7), values(8), values(9), values(10))
+        Next row
 
         FileClose(1)
 

@@ -11,9 +11,6 @@ Imports Microsoft.VisualBasic.Compatibility.VB6
 Partial Friend Class MainForm
     Inherits System.Windows.Forms.Form
 
-    '*******************
-    'Neccessary Declarations
-    '*******************
     'This procedure loads an individual entry into the grid.
     'It also updates the categories as well as the authors.
     ''' <summary>
@@ -21,61 +18,61 @@ Partial Friend Class MainForm
     ''' to 10, and fields 0 to 3 keep their own columns. Column 11 is the picture file column that
     ''' CheckForPicture and the click handler test.
     ''' </summary>
-    Public Sub OpeningProcedure(ByVal StringToOpen As String, ByVal EntryCislo As Single)
+    Public Sub OpeningProcedure(ByVal StringToOpen As String, ByVal EntryNumber As Single)
         Dim Counter As Short
-            Dim ExitFlag, AuthorExists As Boolean
-            Dim StrArray
+            Dim CategoryExists, AuthorExists As Boolean
+            Dim fields
             ' The code reads indexes up to 11, so eight extra commas let short lines through. For
             ' example, "7,pic.jpg,auth,Nature" has 3 commas; with 11 it splits into 12 parts, and
             ' parts 4 to 11 become empty strings.
             StringToOpen = StringToOpen & ",,,,,,,,"
-            StrArray = Split(StringToOpen, ",")
+            fields = Split(StringToOpen, ",")
 
             With grdTable1
                 Dim newRowIndex As Integer = .Rows.Add()
                 ' Val turns the entry number into a number. A non-numeric field gives 0, which
                 ' CheckForValidEntry treats as a deleted entry.
-                .Item(0, newRowIndex).Value() = Val(StrArray(0))
-                .Item(1, newRowIndex).Value() = StrArray(1)
-                .Item(2, newRowIndex).Value() = StrArray(2)
-                .Item(3, newRowIndex).Value() = StrArray(3)
-                .Item(4, newRowIndex).Value() = StrArray(5)
-                .Item(5, newRowIndex).Value() = StrArray(6)
-                .Item(6, newRowIndex).Value() = StrArray(7)
-                .Item(7, newRowIndex).Value() = StrArray(8)
-                .Item(8, newRowIndex).Value() = StrArray(9)
-                .Item(9, newRowIndex).Value() = StrArray(10)
-                .Item(10, newRowIndex).Value() = StrArray(11)
+                .Item(0, newRowIndex).Value() = Val(fields(0))
+                .Item(1, newRowIndex).Value() = fields(1)
+                .Item(2, newRowIndex).Value() = fields(2)
+                .Item(3, newRowIndex).Value() = fields(3)
+                .Item(4, newRowIndex).Value() = fields(5)
+                .Item(5, newRowIndex).Value() = fields(6)
+                .Item(6, newRowIndex).Value() = fields(7)
+                .Item(7, newRowIndex).Value() = fields(8)
+                .Item(8, newRowIndex).Value() = fields(9)
+                .Item(9, newRowIndex).Value() = fields(10)
+                .Item(10, newRowIndex).Value() = fields(11)
                 ' The file name sits in field 4 of the line but is shown in the last column.
-                .Item(11, newRowIndex).Value() = StrArray(4)
+                .Item(11, newRowIndex).Value() = fields(4)
             End With
             'Go through categories and check if category is present in the list
             For Counter = 0 To cmbCategories.Items.Count
                 ' The category is added only when no existing item has the same text, so repeats
                 ' are not listed twice.
-                If GetItemString(cmbCategories, Counter) = StrArray(3) Then
-                    ExitFlag = True
+                If GetItemString(cmbCategories, Counter) = fields(3) Then
+                    CategoryExists = True
                 End If
             Next
-            If ExitFlag <> True Then cmbCategories.Items.Add(StrArray(3))
-            ExitFlag = False
+            If CategoryExists <> True Then cmbCategories.Items.Add(fields(3))
+            CategoryExists = False
 
             'Go through authors and check if author is present in the list
             For Counter = 0 To cmbAuthors.Items.Count
                 ' Same check for authors, so each author appears once however many entries they
                 ' have.
-                If GetItemString(cmbAuthors, Counter) = StrArray(2) Then
+                If GetItemString(cmbAuthors, Counter) = fields(2) Then
                     AuthorExists = True
                 End If
             Next
-            If AuthorExists <> True Then cmbAuthors.Items.Add(StrArray(2))
+            If AuthorExists <> True Then cmbAuthors.Items.Add(fields(2))
 
             AuthorExists = False
 
             ' Both counts are overwritten on each call, so after loading they hold the value from
             ' the last line loaded.
-            Numofentries = EntryCislo
-            NumofentriesTotal = EntryCislo
+            Numofentries = EntryNumber
+            NumofentriesTotal = EntryNumber
     End Sub
 
 
