@@ -78,8 +78,8 @@ Module FileHandling
     ''' restarts scanning.
     ''' </summary>
     Sub OpenInputFileAgain()
-        Dim FirstLine As String
-        Dim multiline As Object
+        Dim lineText As String
+        Dim fields As Object
         Dim linecount As Short
         mStrAppPath = My.Application.Info.DirectoryPath & "\"
         ' Starts at 1 and grows by one for each row added, so the number of rows loaded is
@@ -87,35 +87,35 @@ Module FileHandling
         linecount = 1
         ' The directory label text is joined straight to the filename, with no separator added, so
         ' the directory text must already end with one.
-        FileOpen(1, MainForm.lblDirectory.Text + MainForm.lblFilename.Text, OpenMode.Input)        '###file name###
+        FileOpen(1, MainForm.lblDirectory.Text + MainForm.lblFilename.Text, OpenMode.Input)
         Do Until EOF(1)       'reads file until no more lines left.
-            FirstLine = LineInput(1)
+            lineText = LineInput(1)
             ' Eight extra commas make any line with at least four fields split into twelve or
             ' more. For example, "7,Title,Author,Color" gives indexes 0 to 11, so the reads up to
-            ' multiline(11) below find empty strings instead of running out of range.
-            FirstLine = FirstLine + ",,,,,,,,"
-            multiline = Split(FirstLine, ",")
+            ' fields(11) below find empty strings instead of running out of range.
+            lineText = lineText + ",,,,,,,,"
+            fields = Split(lineText, ",")
             ' A line is kept when field 3 equals the category box text exactly, and every line is
             ' kept when the box reads All.
-            If (multiline(3) = MainForm.cmbCategories.Text Or MainForm.cmbCategories.Text = "All") Then
+            If (fields(3) = MainForm.cmbCategories.Text Or MainForm.cmbCategories.Text = "All") Then
                 With MainForm.grdTable1
                     Dim idx As Integer = .Rows.Add()
                     ' Val turns the entry number into a number and gives 0 when the field doesn't
                     ' start with digits.
-                    .Item(0, idx).Value = Val(multiline(0))
-                    .Item(1, idx).Value = multiline(1)
-                    .Item(2, idx).Value = multiline(2)
-                    .Item(3, idx).Value = multiline(3)
+                    .Item(0, idx).Value = Val(fields(0))
+                    .Item(1, idx).Value = fields(1)
+                    .Item(2, idx).Value = fields(2)
+                    .Item(3, idx).Value = fields(3)
                     ' Fields 5 to 11 fill columns 4 to 10, and field 4 goes last, into column 11.
                     ' The save routines write column 11 back as the fifth field.
-                    .Item(4, idx).Value = multiline(5)
-                    .Item(5, idx).Value = multiline(6)
-                    .Item(6, idx).Value = multiline(7)
-                    .Item(7, idx).Value = multiline(8)
-                    .Item(8, idx).Value = multiline(9)
-                    .Item(9, idx).Value = multiline(10)
-                    .Item(10, idx).Value = multiline(11)
-                    .Item(11, idx).Value = multiline(4)
+                    .Item(4, idx).Value = fields(5)
+                    .Item(5, idx).Value = fields(6)
+                    .Item(6, idx).Value = fields(7)
+                    .Item(7, idx).Value = fields(8)
+                    .Item(8, idx).Value = fields(9)
+                    .Item(9, idx).Value = fields(10)
+                    .Item(10, idx).Value = fields(11)
+                    .Item(11, idx).Value = fields(4)
                 End With
                 linecount += 1
             End If
@@ -130,38 +130,37 @@ Module FileHandling
         MainForm.ScanNext()
     End Sub
     Sub SaveOutputFile()
-        ' Any failure jumps to DoNext and shows a message. This includes a filename with no dot,
+        ' Any failure jumps to WriteError and shows a message. This includes a filename with no dot,
         ' where InStr gives 0 and Mid gets a length of -1. For example, entries.csv with category
         ' Color is saved as entries_judged_Color.csv.
-        On Error GoTo DoNext
+        On Error GoTo WriteError
 
         'it says "writing" rather than using a variable for file name since there are just too many file names and people move them around.
         FileOpen(1, MainForm.lblDirectory.Text + "/" + Mid(MainForm.lblFilename.Text, 1, InStr(1, MainForm.lblFilename.Text, ".") - 1) + "_judged_" + MainForm.cmbCategories.Text + ".csv", OpenMode.Output)
-        Dim linecount, entrycount As Short
-        linecount = 1 : entrycount = 0
-        Dim ArrData(11) As Object
+        Dim row, column As Short
+        Dim values(11) As Object
         ' The loop stops at RowCount - 2, so the grid's last row is never written.
-        For linecount = 0 To (MainForm.grdTable1.RowCount - 2)
-            For entrycount = 0 To (MainForm.grdTable1.ColumnCount - 1)
+        For row = 0 To (MainForm.grdTable1.RowCount - 2)
+            For column = 0 To (MainForm.grdTable1.ColumnCount - 1)
                 ' For column 11, the value written is "No file" when the link is empty, otherwise
                 ' the link itself.
-                If entrycount = 11 Then
-                    If MainForm.grdTable1.Item(11, linecount).Value = "" Then
-                        ArrData(entrycount) = "No file"
+                If column = 11 Then
+                    If MainForm.grdTable1.Item(11, row).Value = "" Then
+                        values(column) = "No file"
                     Else
-                        ArrData(entrycount) = MainForm.grdTable1.Item(11, linecount).Value
+                        values(column) = MainForm.grdTable1.Item(11, row).Value
                     End If
                 Else
-                    ArrData(entrycount) = MainForm.grdTable1.Item(entrycount, linecount).Value
+                    values(column) = MainForm.grdTable1.Item(column, row).Value
                 End If
             Next
             ' Column 11 goes in the fifth place, which restores the input's field order. WriteLine
             ' separates the fields with commas and puts strings in quotes.
-            WriteLine(1, ArrData(0), ArrData(1), ArrData(2), ArrData(3), ArrData(11), ArrData(4), ArrData(5), ArrData(6), ArrData(7), ArrData(8), ArrData(9), ArrData(10))
+            WriteLine(1, values(0), values(1), values(2), values(3), values(11), values(4), values(5), values(6), values(7), values(8), values(9), values(10))
         Next
         FileClose(1)
         Exit Sub
-DoNext:
+WriteError:
         MsgBox("Problem with output file writing. Did you open the file with entries?")
 
     End Sub
@@ -170,30 +169,30 @@ DoNext:
     ''' column 11 becomes "No file" in the fifth field.
     ''' </summary>
     Sub SaveAddFile()
-        On Error GoTo DoNext
+        On Error GoTo WriteError
         mStrAppPath = My.Application.Info.DirectoryPath & "\"
-        FileOpen(1, MainForm.lblDirectory.Text + "/" + Mid(MainForm.lblFilename.Text, 1, InStr(1, MainForm.lblFilename.Text, ".") - 1) + "_ItemsAdded.csv", OpenMode.Output)          '###file name###
-        Dim linecount, entrycount As Short
-        Dim ArrData(11) As Object
-        For linecount = 0 To (MainForm.grdTable1.RowCount - 2) '###ROW number###
-            For entrycount = 0 To (MainForm.grdTable1.ColumnCount - 1) '###COl number###
-                If entrycount = 11 Then
-                    If MainForm.grdTable1.Item(11, linecount).Value = "" Then
-                        ArrData(11) = "No file"
+        FileOpen(1, MainForm.lblDirectory.Text + "/" + Mid(MainForm.lblFilename.Text, 1, InStr(1, MainForm.lblFilename.Text, ".") - 1) + "_ItemsAdded.csv", OpenMode.Output)
+        Dim row, column As Short
+        Dim values(11) As Object
+        For row = 0 To (MainForm.grdTable1.RowCount - 2)
+            For column = 0 To (MainForm.grdTable1.ColumnCount - 1)
+                If column = 11 Then
+                    If MainForm.grdTable1.Item(11, row).Value = "" Then
+                        values(11) = "No file"
                     Else
-                        ArrData(11) = MainForm.grdTable1.Item(11, linecount).Value
+                        values(11) = MainForm.grdTable1.Item(11, row).Value
                     End If
                 Else
-                    ArrData(entrycount) = MainForm.grdTable1.Item(entrycount, linecount).Value
+                    values(column) = MainForm.grdTable1.Item(column, row).Value
                 End If
             Next
             ' Column 11, or "No file", goes fifth, matching the field order that
             ' OpenInputFileAgain reads.
-            WriteLine(1, ArrData(0), ArrData(1), ArrData(2), ArrData(3), ArrData(11), ArrData(4), ArrData(5), ArrData(6), ArrData(7), ArrData(8), ArrData(9), ArrData(10))
+            WriteLine(1, values(0), values(1), values(2), values(3), values(11), values(4), values(5), values(6), values(7), values(8), values(9), values(10))
         Next
         FileClose(1)
         Exit Sub
-DoNext:
+WriteError:
         MsgBox("Problem with ADD file writing.")
 
     End Sub
@@ -202,28 +201,28 @@ DoNext:
     ''' entries_ItemsDeleted.csv.
     ''' </summary>
     Sub SaveDeleteFile()
-        On Error GoTo DoNext
+        On Error GoTo WriteError
         mStrAppPath = My.Application.Info.DirectoryPath & "\"
         FileOpen(1, MainForm.lblDirectory.Text + "/" + Mid(MainForm.lblFilename.Text, 1, InStr(1, MainForm.lblFilename.Text, ".") - 1) + "_ItemsDeleted.csv", OpenMode.Output)
-        Dim linecount, entrycount As Short
-        Dim ArrData(11) As Object
-        For linecount = 0 To (MainForm.grdTable1.RowCount - 2) '###ROW number###
-            For entrycount = 0 To (MainForm.grdTable1.ColumnCount - 1)  'horizontal
-                If entrycount = 11 Then
-                    If MainForm.grdTable1.Item(11, linecount).Value = "" Then
-                        ArrData(11) = "No file"
+        Dim row, column As Short
+        Dim values(11) As Object
+        For row = 0 To (MainForm.grdTable1.RowCount - 2)
+            For column = 0 To (MainForm.grdTable1.ColumnCount - 1)
+                If column = 11 Then
+                    If MainForm.grdTable1.Item(11, row).Value = "" Then
+                        values(11) = "No file"
                     Else
-                        ArrData(11) = MainForm.grdTable1.Item(11, linecount).Value
+                        values(11) = MainForm.grdTable1.Item(11, row).Value
                     End If
                 Else
-                    ArrData(entrycount) = MainForm.grdTable1.Item(entrycount, linecount).Value
+                    values(column) = MainForm.grdTable1.Item(column, row).Value
                 End If
             Next
-            WriteLine(1, ArrData(0), ArrData(1), ArrData(2), ArrData(3), ArrData(11), ArrData(4), ArrData(5), ArrData(6), ArrData(7), ArrData(8), ArrData(9), ArrData(10))
+            WriteLine(1, values(0), values(1), values(2), values(3), values(11), values(4), values(5), values(6), values(7), values(8), values(9), values(10))
         Next
         FileClose(1)
         Exit Sub
-DoNext:
+WriteError:
         MsgBox("Problem with DELETE file writing.")
 
     End Sub
@@ -232,28 +231,28 @@ DoNext:
     ''' entries_awards_Color.csv.
     ''' </summary>
     Sub SaveAwardFile()
-        On Error GoTo DoNext
+        On Error GoTo WriteError
 
         FileOpen(1, MainForm.lblDirectory.Text + "/" + Mid(MainForm.lblFilename.Text, 1, InStr(1, MainForm.lblFilename.Text, ".") - 1) + "_awards_" + MainForm.cmbCategories.Text + ".csv", OpenMode.Output)
-        Dim linecount, entrycount As Short
-        Dim ArrData(11) As Object
-        For linecount = 0 To (MainForm.grdTable1.RowCount - 2)
-            For entrycount = 0 To (MainForm.grdTable1.ColumnCount - 1)
-                If entrycount = 11 Then
-                    If MainForm.grdTable1.Item(11, linecount).Value = "" Then
-                        ArrData(11) = "No file"
+        Dim row, column As Short
+        Dim values(11) As Object
+        For row = 0 To (MainForm.grdTable1.RowCount - 2)
+            For column = 0 To (MainForm.grdTable1.ColumnCount - 1)
+                If column = 11 Then
+                    If MainForm.grdTable1.Item(11, row).Value = "" Then
+                        values(11) = "No file"
                     Else
-                        ArrData(11) = MainForm.grdTable1.Item(11, linecount).Value
+                        values(11) = MainForm.grdTable1.Item(11, row).Value
                     End If
                 Else
-                    ArrData(entrycount) = MainForm.grdTable1.Item(entrycount, linecount).Value
+                    values(column) = MainForm.grdTable1.Item(column, row).Value
                 End If
             Next
-            WriteLine(1, ArrData(0), ArrData(1), ArrData(2), ArrData(3), ArrData(11), ArrData(4), ArrData(5), ArrData(6), ArrData(7), ArrData(8), ArrData(9), ArrData(10))
+            WriteLine(1, values(0), values(1), values(2), values(3), values(11), values(4), values(5), values(6), values(7), values(8), values(9), values(10))
         Next
         FileClose(1)
         Exit Sub
-DoNext:
+WriteError:
         MsgBox("Problem with AWARDS file writing.")
 
     End Sub

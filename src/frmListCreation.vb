@@ -134,20 +134,19 @@ Public Class frmListCreation
 
     Private Function MakeFile() As Boolean
         Dim RandClass As New UniqueRandomString
-        Dim TempRand, RandomNumber As String
-        TempRand = "A"
-        RandomNumber = "B"
+        Dim FirstKey As String
+        Dim RandomKey As String = ""
         Dim dest As String
 
 
-        Dim entry As String = ""
+        Dim fileName As String = ""
 
         dim i as Short
         Dim title As String = ""
         Dim author As String = ""
 
         ' File name entries
-        dim p1, p2, p3, p4 as short
+        dim dashPos, byPos, dashByPos, underbarPos as short
         Dim FilePath As String
 
         On Error GoTo errorTrap
@@ -175,31 +174,31 @@ Public Class frmListCreation
             ' Selecting item i in this single-selection list makes it the SelectedItem read on the
             ' next line.
             lstFiles.SetSelected(i, True) 'select the value
-            entry = CType(lstFiles.SelectedItem, FileInfo).Name ' get the string; e.g., "Title-by-Author.jpg"
+            fileName = CType(lstFiles.SelectedItem, FileInfo).Name ' get the string; e.g., "Title-by-Author.jpg"
             ' Only the two exact cases are removed, so "Sunset-by-Ann.jpg" becomes
             ' "Sunset-by-Ann", while a ".Jpg" name keeps its extension.
-            title = entry.Replace(".jpg", "")  ' remove file extension
+            title = fileName.Replace(".jpg", "")  ' remove file extension
             title = title.Replace(".JPG", "")
 
             ' Find pointer to hyphen dash (-) separator
-            p1 = title.IndexOf("-", 0)
+            dashPos = title.IndexOf("-", 0)
             ' Find pointer to " by " separator
-            p2 = title.IndexOf(" by ", 0)
+            byPos = title.IndexOf(" by ", 0)
             ' Find pointer to -by separator
-            p3 = title.IndexOf("-by", 0)
+            dashByPos = title.IndexOf("-by", 0)
             ' Find pointer to underbar (_) separator
-            p4 = title.IndexOf("_", 0)
+            underbarPos = title.IndexOf("_", 0)
 
 
             author = "Author not specified"
 
-            TempRand = RandClass.generate
+            FirstKey = RandClass.generate
             Dim j As Integer = 0
-            ' Draws until a key differs from TempRand. Setting j to 10000 ends the loop after
+            ' Draws until a key differs from FirstKey. Setting j to 10000 ends the loop after
             ' Next, so at most 10001 draws are made, and if none differs, the last draw is used.
             For j = 0 To 10000
-                RandomNumber = RandClass.generate()
-                If RandomNumber <> TempRand Then
+                RandomKey = RandClass.generate()
+                If RandomKey <> FirstKey Then
                     j = 10000
                 End If
 
@@ -207,7 +206,7 @@ Public Class frmListCreation
 
             ' WriteLine separates the fields with commas and quotes the strings, giving for
             ' example 1,"Sunset-by-Ann","Author not specified",key,"C:\Photos\Sunset-by-Ann.jpg".
-            WriteLine(1, i + 1, title, author, RandomNumber, FilePath & entry)
+            WriteLine(1, i + 1, title, author, RandomKey, FilePath & fileName)
         Next
 
         ' Close file...
