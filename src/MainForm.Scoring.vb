@@ -375,13 +375,13 @@ error1:
 	End Sub
 	
 	''' <summary>
-	''' Returns 1 when Dir finds a normal file matching p, otherwise 0.
+	''' Returns conSuccess (1) when Dir finds a normal file matching path, otherwise conFailure (0).
 	''' </summary>
-	Public Function FileExists(ByRef p As String) As Integer
-		If Dir(p, FileAttribute.Normal) <> "" Then
-			FileExists = 1
+	Public Function FileExists(ByRef path As String) As Integer
+		If Dir(path, FileAttribute.Normal) <> "" Then
+			FileExists = conSuccess
 		Else
-			FileExists = 0
+			FileExists = conFailure
 		End If
 	End Function
 	
