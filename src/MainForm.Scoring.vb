@@ -116,6 +116,7 @@ Partial Friend Class MainForm
 				lblNum(i).ForeColor = System.Drawing.Color.Black
 			Next 
 		End If
+		Dim entryIndex As Short
 		With grdTable1
 			.Item(4, selectedrow).Value = lblSum.Text
 			.Item(4, selectedrow).Style.BackColor = System.Drawing.Color.Lime
@@ -125,13 +126,15 @@ Partial Friend Class MainForm
 				RemoveRedCol1()
 				Exit Sub
 			End If
-			Entry(selectedrow).EntryTotal = Val(lblSum.Text)
-			Entry(selectedrow).EntryJ1 = Val(lblNum(0).Text)
-			Entry(selectedrow).EntryJ2 = Val(lblNum(1).Text)
-			Entry(selectedrow).EntryJ3 = Val(lblNum(2).Text)
-			Entry(selectedrow).EntryJ4 = Val(lblNum(3).Text)
-			Entry(selectedrow).EntryJ5 = Val(lblNum(4).Text)
-			Entry(selectedrow).EntryJ6 = Val(lblNum(5).Text)
+			' Entry keeps the file's order, so a sorted or filtered row finds its record by number.
+			entryIndex = Val(.Item(0, selectedrow).Value) - 1
+			Entry(entryIndex).EntryTotal = Val(lblSum.Text)
+			Entry(entryIndex).EntryJ1 = Val(lblNum(0).Text)
+			Entry(entryIndex).EntryJ2 = Val(lblNum(1).Text)
+			Entry(entryIndex).EntryJ3 = Val(lblNum(2).Text)
+			Entry(entryIndex).EntryJ4 = Val(lblNum(3).Text)
+			Entry(entryIndex).EntryJ5 = Val(lblNum(4).Text)
+			Entry(entryIndex).EntryJ6 = Val(lblNum(5).Text)
 		End With
 		SaveOutputFile()
 
@@ -160,7 +163,7 @@ Partial Friend Class MainForm
 
 		' The line starts with 100 minus the total as a sort key, so ordering by text ranks higher
 		' totals first: a total of 23 gives "77.0000, 23 points, Entry # 005, ...".
-		frmStanding.lstImmediate.Items.Add(Format(100 - Entry(selectedrow).EntryTotal, "00.0000") + ", " + CStr(Entry(selectedrow).EntryTotal) + " points, Entry # " + Format(grdTable1.Item(0, selectedrow).Value, "000") + ", " & grdTable1.Item(2, selectedrow).Value & ", " & grdTable1.Item(1, selectedrow).Value)
+		frmStanding.lstImmediate.Items.Add(Format(100 - Entry(entryIndex).EntryTotal, "00.0000") + ", " + CStr(Entry(entryIndex).EntryTotal) + " points, Entry # " + Format(grdTable1.Item(0, selectedrow).Value, "000") + ", " & grdTable1.Item(2, selectedrow).Value & ", " & grdTable1.Item(1, selectedrow).Value)
 		frmResults.lstResults.Items.Clear()
 		lineCount = frmStanding.lstImmediate.Items.Count
 		If lineCount > 10 Then lineCount = 10

@@ -100,6 +100,16 @@ Module Tests
                            Scan("2")
                            Vote("789")
                            Check("4 rejudged once in standings", F.frmStanding.lstImmediate.Items.Count = 1)
+                           M.cmbSort.Text = "Pic_Name"
+                           M.cmdSort.PerformClick()
+                           Answers.Enqueue("Yes")
+                           Scan("2")
+                           Vote("466")
+                           M.cmbSort.Text = "Pic_#"
+                           M.cmdSort.PerformClick()
+                           M.cmbAuthors.SelectedItem = "Bob Ray"
+                           M.cmbAuthors.SelectedItem = "All"
+                           Check("4 judged after a sort", Cell(4, RowOf(2)) = "16" And Enumerable.Range(0, 4).Count(Function(x) Cell(4, x) = "16") = 1)
                        End Sub)
         Run("4 scoring rules", Sub()
                                    AbstainBy0Vote = True
